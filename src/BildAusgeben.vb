@@ -22,8 +22,8 @@ Friend Class BildAusgeben
             ' user's current entries.
             If formload Then
                 'aktueller Ausgabepfad
-                VB.treepath = TreePath_Aus
-                VB.treeuser = TreeUser_Aus
+                VB.treepath = BP.TreePath_Aus
+                VB.treeuser = BP.TreeUser_Aus
                 VB.deutsch = deutsch
                 VB.Splitten()
 
@@ -68,7 +68,7 @@ Friend Class BildAusgeben
         With Rahmen
             PicOutWidth = .PixelAnpassung() * BBBneu.Width
             PicOutHeight = .PixelAnpassung() * BBBneu.Height
-            ausgabename = TreePath_Aus & OutName
+            ausgabename = BP.TreePath_Aus & BP.Name_Aus
 
             If deutsch Then
                 Me.Text = "Bild ausgeben"
@@ -183,7 +183,7 @@ Friend Class BildAusgeben
             KorrDatWrite.Enabled = True
 
             VB.treepath = BP.TreePath_Ein
-            VB.treeuser = TreeUser_Ein
+            VB.treeuser = BP.TreeUser_Ein
             VB.Splitten()
 
         End If
@@ -197,7 +197,7 @@ Friend Class BildAusgeben
             KorrDatWrite.Checked = False
             KorrDatWrite.Enabled = False
             VB.treepath = BP.TreePath_Ein
-            VB.treeuser = TreeUser_Ein
+            VB.treeuser = BP.TreeUser_Ein
             VB.Splitten()
 
         End If
@@ -265,15 +265,15 @@ Friend Class BildAusgeben
 
         ' These globals are assigned before the write check, so a path that fails the check still
         ' remains in TreePath_Aus.
-        TreePath_Aus = VB.treepath
-        TreeUser_Aus = VB.treeuser
+        BP.TreePath_Aus = VB.treepath
+        BP.TreeUser_Aus = VB.treeuser
 
-        If Not CanWrite(TreePath_Aus) Then
+        If Not CanWrite(BP.TreePath_Aus) Then
             If deutsch Then
-                Kom = "Sie haben kein Schreibrecht für die Ausgabedatei auf " & TreePath_Aus & vbCrLf & _
+                Kom = "Sie haben kein Schreibrecht für die Ausgabedatei auf " & BP.TreePath_Aus & vbCrLf & _
                        "Brechen Sie ab oder wählen Sie einen anderen Pfad"
             Else
-                Kom = "You have no write access for the output file to the directory " & TreePath_Aus & vbCrLf & _
+                Kom = "You have no write access for the output file to the directory " & BP.TreePath_Aus & vbCrLf & _
                        "Cancel or choose a different path!"
             End If
             MessageBox.Show(Kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -282,7 +282,7 @@ Friend Class BildAusgeben
 
         End If
 
-        OutName = Dateiname.Text
+        BP.Name_Aus = Dateiname.Text
 
         KorrDatSchreiben = KorrDatWrite.Checked
         ' exitok is True only on this path. Cancel and a failed write check leave it False.

@@ -15,7 +15,7 @@ Public Class Fensteranordnung
 
         ' Both limits must hold, so a screen narrower than 1048 but at least 800 high gets the
         ' 1280 picture.
-        If (SCREENWHEIGHT < 800) And (SCREENWIDTH < 1048) Then
+        If (SCREENHEIGHT < 800) And (SCREENWIDTH < 1048) Then
             Bild.Image = My.Resources.Fenster1024
 
             Label1.Location = New Point(70, 73)

@@ -17,7 +17,7 @@ Partial Public Class Rahmen
 
         Try
             Cursor = Cursors.WaitCursor
-            Ausgeben.ShowDialog()
+            BildAusgeben.ShowDialog()
             Cursor = Cursors.Default
 
             Arbeitsspeicher()
@@ -83,7 +83,7 @@ Partial Public Class Rahmen
                 WriteProt("Picture " & fn & " saved", 1, "G")
             End If
 
-            If Ausgeben.O_Überschreiben.Checked Then
+            If BildAusgeben.Option3.Checked Then
                 ' When overwriting, the file gets the earlier write time from AltDate back instead
                 ' of the time of saving.
                 File.SetLastWriteTime(fn, AltDate)

@@ -1,0 +1,5 @@
+''' <summary>Colour dialog.</summary>
+Public Class Farbauswahl
+    Inherits Form
+
+End Class

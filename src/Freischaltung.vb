@@ -1,0 +1,5 @@
+''' <summary>Licence.</summary>
+Public Class Freischaltung
+    Inherits Form
+
+End Class

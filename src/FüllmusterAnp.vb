@@ -1,0 +1,5 @@
+''' <summary>Pattern adjustment.</summary>
+Public Class FüllmusterAnp
+    Inherits Form
+
+End Class

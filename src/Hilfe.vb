@@ -1,0 +1,5 @@
+''' <summary>Help.</summary>
+Public Class Hilfe
+    Inherits Form
+
+End Class

@@ -1,0 +1,5 @@
+''' <summary>My fonts.</summary>
+Public Class Schriftarten
+    Inherits Form
+
+End Class

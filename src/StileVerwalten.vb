@@ -1,0 +1,5 @@
+''' <summary>Style manager.</summary>
+Public Class StileVerwalten
+    Inherits Form
+
+End Class
