@@ -17,7 +17,3 @@ Partial Public Module Haupt
     End Sub
 
 End Module
-Partial Public Module Haupt
-    Public Sub SaveCompJPEG(ByVal datei As String, ByVal bmp As Bitmap, ByVal qualität As Long)
-    End Sub
-End Module

@@ -22,14 +22,6 @@ Partial Public Module Haupt
         Throw New NotImplementedException()
     End Function
 
-    Public Sub Abrunden(ByVal ctrl As Control, ByVal r As Integer)
-        Throw New NotImplementedException()
-    End Sub
-
-    Public Sub TipKontur(ByVal ctrl As Control, ByVal r As Integer)
-        Throw New NotImplementedException()
-    End Sub
-
     Public Sub TextImBild(ByVal nr As Integer, ByVal art As String)
         Throw New NotImplementedException()
     End Sub

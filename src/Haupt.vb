@@ -247,3 +247,8 @@ Public Module Haupt
     End Function
 
 End Module
+
+Partial Public Module Haupt
+    Public Sub SaveCompJPEG(ByVal datei As String, ByVal bmp As Bitmap, ByVal qualität As Long)
+    End Sub
+End Module

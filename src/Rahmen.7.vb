@@ -10,8 +10,6 @@ Partial Public Class Rahmen
     End Sub
     Public Sub OberflächeAnpassen()
     End Sub
-    Public Sub ZeigeBoxUndDemo()
-    End Sub
     Public Sub SpracheAnpassen()
     End Sub
     Public Sub AllObjectsMouseDown(ByVal ctrl As Control)
