@@ -1,6 +1,7 @@
 ''' <summary>Preview window.</summary>
 Public Class Vorschau
     Inherits Form
+    Friend WithEvents Bild As New PictureBox()
     Public Sub IniVorschau()
     End Sub
     Public Sub Schrumpfen()
