@@ -85,7 +85,7 @@ Friend Class BildAusgeben
                 ' The two leading line breaks line up each value with its caption in Label1, after
                 ' the heading and the blank line.
                 Label2.Text = vbCrLf & vbCrLf &
-                        .Bild.Image.Width & " / " & .Bild.Image.Height & vbCrLf &
+                        BBBneu.Width & " / " & BBBneu.Height & vbCrLf &
                         PicOutWidth & " / " & PicOutHeight & vbCrLf &
                         .LANG.Value & " / " & .KURZ.Value & vbCrLf &
                         .LgLangNeu.Text & " / " & .LgKurzNeu.Text
@@ -109,7 +109,7 @@ Friend Class BildAusgeben
                         "Aspect ratio output    " & vbCrLf & _
                         "Paper size (in)"
                 Label2.Text = vbCrLf & vbCrLf &
-                        .Bild.Image.Width & " / " & .Bild.Image.Height & vbCrLf &
+                        BBBneu.Width & " / " & BBBneu.Height & vbCrLf &
                         PicOutWidth & " / " & PicOutHeight & vbCrLf &
                         .LANG.Value & " / " & .KURZ.Value & vbCrLf &
                         .LgLangNeu.Text & " / " & .LgKurzNeu.Text

@@ -214,7 +214,7 @@ Public Class Dateiliste
         Try
             Me.Dateien.Items.Clear()
             Dim dirinfo As New DirectoryInfo(cCC)
-            Me.Dateien.Items.AddRange(dirinfo.GetFiles(musteri))
+            Me.Dateien.Items.AddRange(dirinfo.GetFiles(musteri).Select(Function(f) f.Name).ToArray())
             ' Stored with single backslashes so that Splitten can cut and split it.
             trpath = cCC.Replace("\\", "\")
             RaiseEvent TVAfterSel()

@@ -238,17 +238,18 @@ Public Module Haupt
         If deutsch Then WriteProt("Arbeitsspeicher: " & mb & " MB") Else WriteProt("Working memory: " & mb & " MB")
     End Sub
 
-    ''' <summary>Opens a file or an address with the program the system has for it.</summary>
-    Public Function ShellExecute(ByVal hwnd As Integer, ByVal verb As String, ByVal datei As String, ByVal params As String, ByVal dir As String, ByVal show As Integer) As Integer
-        Dim psi As New ProcessStartInfo(datei, params) With {.UseShellExecute = True, .Verb = verb}
-        If Environment.OSVersion.Platform = PlatformID.Unix Then psi = New ProcessStartInfo("xdg-open", datei) With {.UseShellExecute = False}
-        Process.Start(psi)
-        Return 0
-    End Function
-
-End Module
-
-Partial Public Module Haupt
+    ''' <summary>Saves bmp as a JPEG of the given quality (0..100); the resolution set on bmp is kept.</summary>
     Public Sub SaveCompJPEG(ByVal datei As String, ByVal bmp As Bitmap, ByVal qualität As Long)
+        Dim codec As Imaging.ImageCodecInfo = Imaging.ImageCodecInfo.GetImageEncoders().First(Function(c) c.FormatID = Imaging.ImageFormat.Jpeg.Guid)
+        Using parameter As New Imaging.EncoderParameters(1)
+            parameter.Param(0) = New Imaging.EncoderParameter(Imaging.Encoder.Quality, qualität)
+            bmp.Save(datei, codec, parameter)
+        End Using
     End Sub
+
+    ''' <summary>Opens a file or an address with the program the system has for it.</summary>
+    Public Sub ShellExecute(ByVal hwnd As Integer, ByVal verb As String, ByVal datei As String, ByVal params As String, ByVal dir As String, ByVal show As Integer)
+        Process.Start(datei)
+    End Sub
+
 End Module

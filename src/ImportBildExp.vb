@@ -1,7 +1,98 @@
-''' <summary>Explorer-like photo choice.</summary>
+Imports System.IO
+
+''' <summary>
+''' Explorer-like photo choice: the folder tree VB and, for the selected folder or photo block,
+''' thumbnails of its JPEG files in Zelle cells. A click on a thumbnail takes the photo.
+''' </summary>
 Public Class ImportBildExp
     Inherits Form
     Friend WithEvents VB As New VerzBaumExp()
-    Public Sub IniImportBildExp()
+    Private Bilder As New FlowLayoutPanel()     'Miniaturen
+
+    Public Sub New()
+        StartPosition = FormStartPosition.Manual
+        VB.Dock = DockStyle.Left
+        VB.Width = 260
+        Bilder.Dock = DockStyle.Fill
+        Bilder.AutoScroll = True
+        Bilder.BackColor = Color.Ivory
+        Controls.Add(Bilder)
+        Controls.Add(VB)
     End Sub
+
+    ''' <summary>Default place and size, also as RectWahlExp ("left;top;width;height").</summary>
+    Public Sub IniImportBildExp()
+        SetBounds(3 * RANDABSTAND, 3 * RANDABSTAND, 900, 600)
+        RectWahlExp = Left & ";" & Top & ";" & Width & ";" & Height
+    End Sub
+
+    Private Sub ImportBildExp_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If RectWahlExp = "" Then IniImportBildExp()
+        Dim r As String() = RectWahlExp.Split(";"c)
+        SetBounds(CInt(r(0)), CInt(r(1)), CInt(r(2)), CInt(r(3)))
+        If deutsch Then Text = "Bild wählen (Explorer)" Else Text = "Choose picture (explorer)"
+
+        ' Zellenmaße nach ThumbSize (2 = Bild 100 x 75)
+        WPic = 50 * ThumbSize
+        HPic = WPic * 3 \ 4
+        PADPAN = 6
+        HLab = 16
+        FSize = 6 + ThumbSize
+        WZelle = WPic + 2 * PADPAN
+        HZelle = HPic + 8 + HLab + 2 * PADPAN
+
+        VB.deutsch = deutsch
+        VB.SubNodeSize = SubNodeSize
+        VB.treepath = BP.TreePath_Ein
+        VB.treeuser = BP.TreeUser_Ein
+        VB.Splitten()
+    End Sub
+
+    Private Sub ImportBildExp_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If WindowState <> FormWindowState.Normal Then Exit Sub
+        RectWahlExp = Left & ";" & Top & ";" & Width & ";" & Height
+        SubKey = rkey.OpenSubKey("Software\FotoBeschriften", True)
+        SubKey.SetValue("RectWahlExp", RectWahlExp)
+        SubKey.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Thumbnails of the folder's JPEG files, sorted by name: a photo block ("F") shows its
+    ''' SubNodeSize files from SubNodeStart, a folder its first SubNodeSize.
+    ''' </summary>
+    Private Sub VB_AfterSelect() Handles VB.AfterSelect
+        Cursor = Cursors.WaitCursor
+        Do While Bilder.Controls.Count > 0
+            Bilder.Controls(0).Dispose()
+        Loop
+        Dim dateien As FileInfo() = New DirectoryInfo(VB.treepath).GetFiles("*.jpg")
+        Array.Sort(dateien, Function(a, b) String.Compare(a.Name, b.Name))
+        Dim start As Integer = 1
+        If VB.NodeTag = "F" Then start = VB.SubNodeStart
+
+        For Each fi As FileInfo In dateien.Skip(start - 1).Take(VB.SubNodeSize)
+            Dim z As New Zelle()
+            z.LB.Text = fi.Name
+            z.PB.SizeMode = PictureBoxSizeMode.Zoom
+            Try
+                Using fs As New FileStream(fi.FullName, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(fs)
+                    Dim f As Single = Math.Min(WPic / img.Width, HPic / img.Height)
+                    z.PB.Image = New Bitmap(img, CInt(img.Width * f), CInt(img.Height * f))
+                End Using
+            Catch
+                z.PB.Image = My.Resources.ThumbErr
+            End Try
+            AddHandler z.PB.Click, AddressOf Zelle_Click
+            AddHandler z.LB.Click, AddressOf Zelle_Click
+            Bilder.Controls.Add(z)
+        Next
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub Zelle_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim z As Zelle = CType(sender, Control).Parent
+        Hide()
+        Rahmen.FotoÜbernehmen(VB.treepath, VB.treeuser, z.LB.Text)
+    End Sub
+
 End Class

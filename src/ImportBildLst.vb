@@ -1,6 +1,73 @@
-''' <summary>Photo choice from a list.</summary>
+Imports System.IO
+
+''' <summary>
+''' Photo choice from a list: the folder tree and JPEG files of a Dateiliste, a preview of the
+''' selected file, and Ok to take it.
+''' </summary>
 Public Class ImportBildLst
     Inherits Form
-    Public Sub IniImportBildLst()
+    Friend WithEvents DL As New Dateiliste()
+    Private Ansicht As New PictureBox()         'Vorschau der gewählten Datei
+    Private WithEvents Ok As New Button()
+
+    Public Sub New()
+        StartPosition = FormStartPosition.Manual
+        DL.Dock = DockStyle.Left
+        Ansicht.Dock = DockStyle.Fill
+        Ansicht.SizeMode = PictureBoxSizeMode.Zoom
+        Ansicht.BorderStyle = BorderStyle.FixedSingle
+        Ok.Dock = DockStyle.Bottom
+        Ok.Text = "Ok"
+        Ok.Enabled = False
+        Controls.AddRange(New Control() {Ansicht, DL, Ok})
+        AcceptButton = Ok
     End Sub
+
+    ''' <summary>Default place and size, also as RectWahlLst ("left;top;width;height").</summary>
+    Public Sub IniImportBildLst()
+        SetBounds(3 * RANDABSTAND, 3 * RANDABSTAND, 640, 330)
+        RectWahlLst = Left & ";" & Top & ";" & Width & ";" & Height
+    End Sub
+
+    Private Sub ImportBildLst_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If RectWahlLst = "" Then IniImportBildLst()
+        Dim r As String() = RectWahlLst.Split(";"c)
+        SetBounds(CInt(r(0)), CInt(r(1)), CInt(r(2)), CInt(r(3)))
+        If deutsch Then Text = "Bild wählen (Liste)" Else Text = "Choose picture (list)"
+
+        DL.deutsch = deutsch
+        DL.muster = "*.jpg"
+        DL.treepath = BP.TreePath_Ein
+        DL.treeuser = BP.TreeUser_Ein
+        DL.Splitten()
+    End Sub
+
+    Private Sub ImportBildLst_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If WindowState <> FormWindowState.Normal Then Exit Sub
+        RectWahlLst = Left & ";" & Top & ";" & Width & ";" & Height
+        SubKey = rkey.OpenSubKey("Software\FotoBeschriften", True)
+        SubKey.SetValue("RectWahlLst", RectWahlLst)
+        SubKey.Close()
+    End Sub
+
+    ''' <summary>Preview of the selected file (ThumbErr when it cannot be read).</summary>
+    Private Sub DL_DateienSelIndChanged() Handles DL.DateienSelIndChanged
+        Ok.Enabled = DL.filename <> ""
+        Ansicht.Image = Nothing
+        If DL.filename = "" Then Exit Sub
+        Try
+            Using fs As New FileStream(DL.treepath & DL.filename, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(fs)
+                Dim f As Single = Math.Min(Ansicht.Width / img.Width, Ansicht.Height / img.Height)
+                Ansicht.Image = New Bitmap(img, CInt(img.Width * f), CInt(img.Height * f))
+            End Using
+        Catch
+            Ansicht.Image = My.Resources.ThumbErr
+        End Try
+    End Sub
+
+    Private Sub Ok_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Ok.Click
+        Hide()
+        Rahmen.FotoÜbernehmen(DL.treepath, DL.treeuser, DL.filename)
+    End Sub
+
 End Class

@@ -16,7 +16,7 @@ Partial Public Class Rahmen
     ''' Restores the saved settings from the registry, logs each value and prepares the controls and
     ''' drawing surface. Any exception skips every step after it and ends in a message box.
     ''' </summary>
-    Private Sub Mybase_Load()
+    Private Sub Mybase_Load() Handles Me.Load
 
         Try
 

@@ -10,7 +10,7 @@ Partial Public Class Rahmen
     ''' Logs the action, shows the output dialog and stops unless exitok is set. It can write the
     ''' correction file, then saves the JPEG with the chosen DPI and can restore the old file date.
     ''' </summary>
-    Private Sub Ausgeben_B_Click(ByVal sender As System.Object, ByVal e As EventArgs)
+    Private Sub Ausgeben_B_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles Ausgeben_B.Click, m_Ausgeben.Click
 
         If deutsch Then Kom = "Ausgeben" Else Kom = "Output"
         WriteProt(Kom, 1, "B")

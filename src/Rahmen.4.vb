@@ -258,7 +258,7 @@ Partial Public Class Rahmen
             Hinweis.Visible = False                                 'Hinweis löschen
 
             'Speicher freigeben
-            For iy As Integer = 0 To ITe           'alle Bilder freimachen
+            For iy As Integer = 1 To ITe           'alle Bilder außer dem neuen Zuschnitt freimachen
                 If Not BArr(iy) Is Nothing Then BArr(iy).Dispose()
             Next iy
             ' Clears indices 2 to 99 of each array, so entries 0 and 1 survive and every array
@@ -292,6 +292,7 @@ Partial Public Class Rahmen
                 FOBEinlesen()                                       'Parameter einlesen
 
                 BArr(0) = GetPicturePart(BOri, ZUSCHNITT)           'nur 1x beschneiden
+                LängenUmrechnen("P")                                'Längenmaße pixeln
 
                 ' IT is the last entry read, so the controls show that entry, not entry 1.
                 ParArrToControls(IT)                                'in Maske einsetzen
@@ -317,7 +318,7 @@ Partial Public Class Rahmen
     ''' End stops the program at once, without FormClosing or other closing events of the open
     ''' forms.
     ''' </summary>
-    Private Sub Beenden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Beenden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_Beenden.Click
         End                     'Verlasse das Programm
     End Sub
 

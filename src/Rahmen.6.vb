@@ -150,7 +150,7 @@ Partial Public Class Rahmen
         Cursor.Current = Cursors.Default
     End Sub
     '*******************************************
-    Private Sub Glühlampe_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Glühlampe2.MouseDown, Glühlampe3.MouseDown, Glühlampe4.MouseDown, _
+    Private Sub Glühlampe_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Glühlampe1.MouseDown, Glühlampe2.MouseDown, Glühlampe3.MouseDown, Glühlampe4.MouseDown, _
     Glühlampe5.MouseDown, Glühlampe6.MouseDown
         Dim Lampe As PictureBox
         Lampe = sender
@@ -186,7 +186,7 @@ Partial Public Class Rahmen
         Tip.Visible = True ' Join MouseDown mit MouseUP
         TipKontur(Tip, 40) ' abgerundete Konturlinie
     End Sub
-    Private Sub Glühlampe_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Glühlampe2.MouseUp, Glühlampe3.MouseUp, Glühlampe4.MouseUp, Glühlampe5.MouseUp, Glühlampe6.MouseUp
+    Private Sub Glühlampe_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Glühlampe1.MouseUp, Glühlampe2.MouseUp, Glühlampe3.MouseUp, Glühlampe4.MouseUp, Glühlampe5.MouseUp, Glühlampe6.MouseUp
         ' Releasing the button on any of these lamps hides the tip.
         Tip.Visible = False
     End Sub
@@ -198,6 +198,7 @@ Partial Public Class Rahmen
         ImportBildExp.Close()
         ' IT is reset to ITe before anything is written.
         Haupt.IT = Haupt.ITe
+        Haupt.TP = Haupt.TPa(Haupt.IT) : Haupt.D2 = Haupt.D2a(Haupt.IT) : Haupt.D3 = Haupt.D3a(Haupt.IT) : Haupt.SB = Haupt.SBa(Haupt.IT) : Haupt.UT = Haupt.UTa(Haupt.IT)
         ' The key must already exist. OpenSubKey returns Nothing otherwise, and the first SetValue
         ' then throws while the form is closing.
         subkey = rkey.OpenSubKey("Software\FotoBeschriften", True)
@@ -414,7 +415,7 @@ Partial Public Class Rahmen
     Private Sub m_SystemInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles m_SystemInfo.Click
         SystemInfo.ShowDialog()
     End Sub
-    Private Sub HS1_Click()
+    Private Sub HS1_Click() Handles HS1.Click
         ' The topic code is set before Hilfe is shown.
         Haupt.hilfecode = curhelp
         Hilfe.Show()
