@@ -196,7 +196,7 @@ Public Module Haupt
             Schriften.Clear()
             Using ifc As New Text.InstalledFontCollection()
                 For Each ff As FontFamily In ifc.Families
-                    Schriften.Add(ff.Name)
+                    If Not Schriften.Contains(ff.Name) Then Schriften.Add(ff.Name)
                 Next
             End Using
         End If

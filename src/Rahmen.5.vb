@@ -109,6 +109,7 @@ Partial Public Class Rahmen
             End If
             WriteProt(Kom, 1, "B")
         End If
+        StileEinlesen()
     End Sub
 #End Region
 
@@ -259,7 +260,7 @@ Partial Public Class Rahmen
         End Try
     End Sub
 
-    Private Sub Var3D_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Var3D_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Var3D.ValueChanged
         Dim v3d As NumericUpDown = CType(sender, NumericUpDown)
         If v3d.Value > 8 Then v3d.Value = 1
         If v3d.Value < 1 Then v3d.Value = 8
@@ -269,7 +270,7 @@ Partial Public Class Rahmen
         End If
     End Sub
 
-    Private Sub Muster3D_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Muster3D_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Muster3D.ValueChanged
         Dim m3d As NumericUpDown = CType(sender, NumericUpDown)
         If m3d.Value > 48 Then m3d.Value = 1
         If m3d.Value < 1 Then m3d.Value = 48
@@ -281,7 +282,7 @@ Partial Public Class Rahmen
         End If
     End Sub
 
-    Private Sub Farbton3D_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Farbton3D_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Farbton3D.ValueChanged
         Dim f3d As NumericUpDown = CType(sender, NumericUpDown)
         ' Hue does not wrap to 0 or 360: going past 360 gives 10, going below 0 gives 350.
         If f3d.Value > 360 Then f3d.Value = 10
@@ -292,7 +293,7 @@ Partial Public Class Rahmen
         End If
     End Sub
 
-    Private Sub KFarbe3D_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub KFarbe3D_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles KFarbe3D.CheckedChanged
         If ladenok Then
             Dim kf As CheckBox = CType(sender, CheckBox)
             D3a(IT).KFarbe = kf.Checked
@@ -300,7 +301,7 @@ Partial Public Class Rahmen
         End If
     End Sub
 
-    Private Sub HFarbe3D_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HFarbe3D_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles HFarbe3D.CheckedChanged
         If ladenok Then
             Dim hf As CheckBox = CType(sender, CheckBox)
             D3a(IT).HFarbe = hf.Checked
@@ -308,7 +309,7 @@ Partial Public Class Rahmen
         End If
     End Sub
 
-    Private Sub Füllfarbe3D_B_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Füllfarbe3D_B_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Füllfarbe3D_B.Click
         commoncolor = Füllfarbe3D.BackColor
         Farbauswahl.ShowDialog()
         Füllfarbe3D.BackColor = commoncolor
@@ -316,7 +317,7 @@ Partial Public Class Rahmen
         ZeigeDemo_3D()
     End Sub
 
-    Private Sub Transparenz3D_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Transparenz3D_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Transparenz3D.ValueChanged
         Dim tr3d As NumericUpDown = CType(sender, NumericUpDown)
         If tr3d.Value > 100 Then tr3d.Value = 0
         If tr3d.Value < 0 Then tr3d.Value = 100
@@ -476,7 +477,7 @@ Partial Public Class Rahmen
         End If
     End Sub
 
-    Private Sub FüllfarbeSB_B_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FüllfarbeSB_B_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FüllfarbeSB_B.Click
         commoncolor = FüllfarbeSB.BackColor
         Farbauswahl.ShowDialog()
         FüllfarbeSB.BackColor = commoncolor
@@ -484,7 +485,7 @@ Partial Public Class Rahmen
         ZeigeDemo_SB()
     End Sub
 
-    Private Sub TransparenzSB_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TransparenzSB_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TransparenzSB.ValueChanged
         Dim trsb As NumericUpDown = CType(sender, NumericUpDown)
         If trsb.Value > 100 Then trsb.Value = 0
         If trsb.Value < 0 Then trsb.Value = 100

@@ -57,7 +57,7 @@ Partial Public Class Rahmen
     ''' </summary>
     Public ladenok As Boolean = False
     Private Const MMAX As Integer = 48
-    Const Number As String = "063660-465632-512712"
+    Friend Const Number As String = "063660-465632-512712"
 #End Region
 
     ''' <summary>
