@@ -244,8 +244,8 @@ Partial Public Class Rahmen
             End If
 
             Fontnamen.Text = TP.Fontname
-            ' The font name combo shows its own font at the caption size and style.
-            Fontnamen.Font = New Font(TP.Fontname, TP.Textgröße, TP.Fontstil)
+            ' The font name box shows its own font in the caption's style, at the box's size.
+            Fontnamen.Font = New Font(TP.Fontname, Fontnamen.Font.Size, TP.Fontstil)
             WriteProt("TP_Fontname=" & TP.Fontname)
 
             TP.Textpos.X = SubKey.GetValue("TPPosX", "5")
