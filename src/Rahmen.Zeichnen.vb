@@ -7,8 +7,13 @@ Partial Public Class Rahmen
         Box3D_.Visible = (v = 5)
         BoxSB_.Visible = (v = 6)
         BoxUT_.Visible = (v = 7)
+        ' The boxes can be used once a photo is there, like the caption group.
+        For Each box As GroupBox In {Box2D_, Box3D_, BoxSB_, BoxUT_}
+            box.Enabled = Gruppe1.Enabled
+        Next
         ' The "+" beside the pattern spinners belongs to the frame boxes.
         Anpassung_B.Visible = (v >= 4)
+        Anpassung_B.BringToFront()
         Select Case v
             Case 4 : ZeigeDemo_2D()
             Case 5 : ZeigeDemo_3D()
