@@ -114,6 +114,15 @@ Partial Public Class Rahmen
         Text = MeText
         Width = Math.Min(Width, SCREENWIDTH - 2 * RANDABSTAND)
         Height = Math.Min(Height, SCREENHEIGHT - 2 * RANDABSTAND)
+        ' Mono draws no number in a right-aligned spin box, so there they are left-aligned.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then LinksAusrichten(Me)
+    End Sub
+
+    Private Sub LinksAusrichten(ByVal ctrl As Control)
+        For Each c As Control In ctrl.Controls
+            If TypeOf c Is NumericUpDown Then CType(c, NumericUpDown).TextAlign = HorizontalAlignment.Left
+            LinksAusrichten(c)
+        Next
     End Sub
 
     ''' <summary>Every control below ctrl reports its mouse button; a click outside the font list closes it.</summary>
