@@ -31,6 +31,9 @@ Friend Class BildAusgeben
                 KorrDatWrite.Checked = KorrDatSchreiben
             End If
 
+            ' Mono lays the folder tree out taller than the dialog scales; the file name stays in front.
+            Dateiname.BringToFront() : Label3.BringToFront()
+
             ' This overrides the designer size of the tip panel.
             Tip.Width = 318
             Tip.Height = 196

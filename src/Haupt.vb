@@ -238,12 +238,22 @@ Public Module Haupt
         If deutsch Then WriteProt("Arbeitsspeicher: " & mb & " MB") Else WriteProt("Working memory: " & mb & " MB")
     End Sub
 
-    ''' <summary>Saves bmp as a JPEG of the given quality (0..100); the resolution set on bmp is kept.</summary>
+    ''' <summary>
+    ''' Saves bmp as a JPEG of the given quality (0..100) with the resolution set on bmp, written
+    ''' into the JFIF header (dots per inch), which GDI+ under Mono leaves unset.
+    ''' </summary>
     Public Sub SaveCompJPEG(ByVal datei As String, ByVal bmp As Bitmap, ByVal qualität As Long)
         Dim codec As Imaging.ImageCodecInfo = Imaging.ImageCodecInfo.GetImageEncoders().First(Function(c) c.FormatID = Imaging.ImageFormat.Jpeg.Guid)
-        Using parameter As New Imaging.EncoderParameters(1)
+        Using parameter As New Imaging.EncoderParameters(1), datenstrom As New MemoryStream()
             parameter.Param(0) = New Imaging.EncoderParameter(Imaging.Encoder.Quality, qualität)
-            bmp.Save(datei, codec, parameter)
+            bmp.Save(datenstrom, codec, parameter)
+            Dim daten As Byte() = datenstrom.ToArray()
+            If Text.Encoding.ASCII.GetString(daten, 6, 4) = "JFIF" Then
+                daten(13) = 1
+                daten(14) = CByte(CInt(bmp.HorizontalResolution) \ 256) : daten(15) = CByte(CInt(bmp.HorizontalResolution) Mod 256)
+                daten(16) = CByte(CInt(bmp.VerticalResolution) \ 256) : daten(17) = CByte(CInt(bmp.VerticalResolution) Mod 256)
+            End If
+            File.WriteAllBytes(datei, daten)
         End Using
     End Sub
 
