@@ -232,6 +232,26 @@ Public Module Haupt
         GC.WaitForPendingFinalizers()
     End Sub
 
+    ''' <summary>The window's place and size as "left;top;width;height".</summary>
+    Public Function Rechteck(ByVal f As Form) As String
+        Dim r As Rectangle = If(f.WindowState = FormWindowState.Normal, f.Bounds, f.RestoreBounds)
+        Return r.Left & ";" & r.Top & ";" & r.Width & ";" & r.Height
+    End Function
+
+    ''' <summary>Places the window at rect ("left;top;width;height").</summary>
+    Public Sub Platzieren(ByVal f As Form, ByVal rect As String)
+        Dim r As String() = rect.Split(";"c)
+        f.SetBounds(CInt(r(0)), CInt(r(1)), CInt(r(2)), CInt(r(3)))
+    End Sub
+
+    ''' <summary>Stores the window's place under name in the program's registry key and returns it.</summary>
+    Public Function RechteckMerken(ByVal f As Form, ByVal name As String) As String
+        Using key As RegistryKey = rkey.CreateSubKey("Software\FotoBeschriften")
+            key.SetValue(name, Rechteck(f))
+        End Using
+        Return Rechteck(f)
+    End Function
+
     ''' <summary>Logs the memory the program uses.</summary>
     Public Sub Arbeitsspeicher()
         Dim mb As Long = Process.GetCurrentProcess().WorkingSet64 \ (1024 * 1024)

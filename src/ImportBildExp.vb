@@ -23,13 +23,11 @@ Public Class ImportBildExp
     ''' <summary>Default place and size, also as RectWahlExp ("left;top;width;height").</summary>
     Public Sub IniImportBildExp()
         SetBounds(3 * RANDABSTAND, 3 * RANDABSTAND, 900, 600)
-        RectWahlExp = Left & ";" & Top & ";" & Width & ";" & Height
+        RectWahlExp = Rechteck(Me)
     End Sub
 
     Private Sub ImportBildExp_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        If RectWahlExp = "" Then IniImportBildExp()
-        Dim r As String() = RectWahlExp.Split(";"c)
-        SetBounds(CInt(r(0)), CInt(r(1)), CInt(r(2)), CInt(r(3)))
+        If RectWahlExp = "" Then IniImportBildExp() Else Platzieren(Me, RectWahlExp)
         If deutsch Then Text = "Bild wählen (Explorer)" Else Text = "Choose picture (explorer)"
 
         ' Zellenmaße nach ThumbSize (2 = Bild 100 x 75)
@@ -49,11 +47,7 @@ Public Class ImportBildExp
     End Sub
 
     Private Sub ImportBildExp_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        If WindowState <> FormWindowState.Normal Then Exit Sub
-        RectWahlExp = Left & ";" & Top & ";" & Width & ";" & Height
-        SubKey = rkey.OpenSubKey("Software\FotoBeschriften", True)
-        SubKey.SetValue("RectWahlExp", RectWahlExp)
-        SubKey.Close()
+        RectWahlExp = RechteckMerken(Me, "RectWahlExp")
     End Sub
 
     ''' <summary>

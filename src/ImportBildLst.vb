@@ -26,13 +26,11 @@ Public Class ImportBildLst
     ''' <summary>Default place and size, also as RectWahlLst ("left;top;width;height").</summary>
     Public Sub IniImportBildLst()
         SetBounds(3 * RANDABSTAND, 3 * RANDABSTAND, 640, 330)
-        RectWahlLst = Left & ";" & Top & ";" & Width & ";" & Height
+        RectWahlLst = Rechteck(Me)
     End Sub
 
     Private Sub ImportBildLst_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        If RectWahlLst = "" Then IniImportBildLst()
-        Dim r As String() = RectWahlLst.Split(";"c)
-        SetBounds(CInt(r(0)), CInt(r(1)), CInt(r(2)), CInt(r(3)))
+        If RectWahlLst = "" Then IniImportBildLst() Else Platzieren(Me, RectWahlLst)
         If deutsch Then Text = "Bild wählen (Liste)" Else Text = "Choose picture (list)"
 
         DL.deutsch = deutsch
@@ -43,11 +41,7 @@ Public Class ImportBildLst
     End Sub
 
     Private Sub ImportBildLst_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        If WindowState <> FormWindowState.Normal Then Exit Sub
-        RectWahlLst = Left & ";" & Top & ";" & Width & ";" & Height
-        SubKey = rkey.OpenSubKey("Software\FotoBeschriften", True)
-        SubKey.SetValue("RectWahlLst", RectWahlLst)
-        SubKey.Close()
+        RectWahlLst = RechteckMerken(Me, "RectWahlLst")
     End Sub
 
     ''' <summary>Preview of the selected file (ThumbErr when it cannot be read).</summary>

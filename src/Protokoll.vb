@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>Log window.</summary>
 Public Class Protokoll
     Inherits Form
@@ -23,19 +21,14 @@ Public Class Protokoll
         Dim breite As Integer = Math.Max(300, SCREENWIDTH - Rahmen.Right - 2 * RANDABSTAND)
         Dim links As Integer = Math.Min(Rahmen.Right + RANDABSTAND, SCREENWIDTH - breite - RANDABSTAND)
         SetBounds(links, Rahmen.Top, breite, Rahmen.Height)
-        RectProt = Left & ";" & Top & ";" & Width & ";" & Height
+        RectProt = Rechteck(Me)
     End Sub
 
     ''' <summary>Takes the place stored in RectProt ("left;top;width;height"), else the default one.</summary>
     Private Sub Protokoll_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ScaleFont(Me)
         SpracheAnpassen()
-        If RectProt = "" Then
-            IniProtokoll()
-        Else
-            Dim r As String() = RectProt.Split(";"c)
-            SetBounds(CInt(r(0)), CInt(r(1)), CInt(r(2)), CInt(r(3)))
-        End If
+        If RectProt = "" Then IniProtokoll() Else Platzieren(Me, RectProt)
     End Sub
 
     ''' <summary>
@@ -43,11 +36,7 @@ Public Class Protokoll
     ''' m_AnzeigeProtokoll only toggles Visible: a close by the user hides the window.
     ''' </summary>
     Private Sub Protokoll_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        Dim r As Rectangle = If(WindowState = FormWindowState.Normal, Bounds, RestoreBounds)
-        RectProt = r.Left & ";" & r.Top & ";" & r.Width & ";" & r.Height
-        Using key As RegistryKey = rkey.CreateSubKey("Software\FotoBeschriften")
-            key.SetValue("RectProt", RectProt)
-        End Using
+        RectProt = RechteckMerken(Me, "RectProt")
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Hide()

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>Preview window.</summary>
 Public Class Vorschau
     Inherits Form
@@ -21,7 +19,7 @@ Public Class Vorschau
         Dim breite As Integer = SCREENWIDTH * 2 \ 3
         Dim höhe As Integer = SCREENHEIGHT * 2 \ 3
         SetBounds((SCREENWIDTH - breite) \ 2, (SCREENHEIGHT - höhe) \ 2, breite, höhe)
-        RectPrev = Left & ";" & Top & ";" & Width & ";" & Height
+        RectPrev = Rechteck(Me)
     End Sub
 
     ''' <summary>Fits the window to the picture's aspect within its current size.</summary>
@@ -40,21 +38,12 @@ Public Class Vorschau
     ''' <summary>Takes the place stored in RectPrev ("left;top;width;height"), else the default one.</summary>
     Private Sub Vorschau_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         SpracheAnpassen()
-        If RectPrev = "" Then
-            IniVorschau()
-        Else
-            Dim r As String() = RectPrev.Split(";"c)
-            SetBounds(CInt(r(0)), CInt(r(1)), CInt(r(2)), CInt(r(3)))
-        End If
+        If RectPrev = "" Then IniVorschau() Else Platzieren(Me, RectPrev)
     End Sub
 
     ''' <summary>Keeps RectPrev (and its registry value) current; the window itself may go.</summary>
     Private Sub Vorschau_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        Dim r As Rectangle = If(WindowState = FormWindowState.Normal, Bounds, RestoreBounds)
-        RectPrev = r.Left & ";" & r.Top & ";" & r.Width & ";" & r.Height
-        Using key As RegistryKey = rkey.CreateSubKey("Software\FotoBeschriften")
-            key.SetValue("RectPrev", RectPrev)
-        End Using
+        RectPrev = RechteckMerken(Me, "RectPrev")
     End Sub
 
 End Class
