@@ -289,6 +289,7 @@ Partial Public Class Rahmen
             If Modus = "Reproduzieren" Then
                 ' Sets IT and ITe from the file, so the following steps work on the entry named by
                 ' the last "Nr".
+                IT = 1 : ITe = 1                                    'nur Element 1 ist nach dem Löschen noch da
                 FOBEinlesen()                                       'Parameter einlesen
 
                 BArr(0) = GetPicturePart(BOri, ZUSCHNITT)           'nur 1x beschneiden

@@ -1,0 +1,88 @@
+Imports System.Reflection
+
+Public Class FotoTests
+
+    <Fact>
+    Public Sub Foto_aus_Liste_und_Explorer_zeigt_Zuschnitt_und_Groesse()
+        Dim f As Rahmen = Hauptfenster
+        Foto("WahlListe", "quer.jpg", 600, 400)
+        Assert.Empty(FotoWählen("WahlListe", "quer.jpg"))
+        Assert.True(f.Gruppe1.Enabled)
+        Assert.Equal("600 x 400 Pixel", f.Auflösung.Text)
+        Assert.Equal(1.5, f.Bild.Image.Width / f.Bild.Image.Height, 2)
+
+        ' The explorer window: folder tree, then a click on the thumbnail. The long side comes first.
+        Foto("WahlExplorer", "hoch.jpg", 400, 600)
+        f.m_BildWählenExp.PerformClick()
+        Dim w As ImportBildExp = Global.FotoBeschriften.My.MyProject.Forms.ImportBildExp
+        w.VB.treepath = Heim & "\WahlExplorer\"
+        w.VB.treeuser = True
+        w.VB.Splitten()
+        Dim z As Zelle = w.Controls.OfType(Of FlowLayoutPanel)().Single().Controls.OfType(Of Zelle)().Single()
+        Dim klick As MethodInfo = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Assert.Empty(Meldungen(Sub() klick.Invoke(z.PB, {EventArgs.Empty})))
+        Assert.Equal("hoch.jpg", BP.Name_Ein)
+        Assert.Equal("600 x 400 Pixel", f.Auflösung.Text)
+        Assert.Equal(10 / 15, f.Bild.Image.Width / f.Bild.Image.Height, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Zuschnitt_15_zu_10_quer_und_hoch_nach_Schnittposition()
+        Dim f As Rahmen = Hauptfenster
+        For Each größe As Size In {New Size(800, 400), New Size(400, 800)}
+            Dim ordner As String = "Schnitt" & größe.Width
+            Foto(ordner, "f.jpg", größe.Width, größe.Height)
+            FotoWählen(ordner, "f.jpg")
+            f.LANG.Value = 15
+            f.KURZ.Value = 10
+            Dim quer As Boolean = größe.Width > größe.Height
+            For Each pos As Integer In {0, 100}
+                Assert.Empty(Meldungen(Sub() f.SchnittPos.Value = pos))
+                ' The excess of 200 pixels lies after the crop at 0 and before it at 100.
+                Dim versatz As Integer = 2 * pos
+                Assert.Equal(If(quer, New Rectangle(versatz, 0, 600, 400), New Rectangle(0, versatz, 400, 600)), ZUSCHNITT)
+                Assert.Equal(ZUSCHNITT.Size, BArr(0).Size)
+                ' The crop's corner shows the photo's colour ramp at that place.
+                Dim ecke As Color = BArr(0).GetPixel(5, 5)
+                Assert.InRange(CInt(If(quer, ecke.R, ecke.B)), 255 * (versatz + 5) \ 800 - 8, 255 * (versatz + 5) \ 800 + 8)
+                Assert.Equal(ZUSCHNITT.Width / ZUSCHNITT.Height, f.Bild.Image.Width / f.Bild.Image.Height, 2)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Laenge_und_Pixel_werden_in_beide_Richtungen_umgerechnet()
+        Dim f As Rahmen = Hauptfenster
+        Foto("Laenge", "f.jpg", 600, 400)
+        FotoWählen("Laenge", "f.jpg")
+        f.LANG.Value = 15
+        f.KURZ.Value = 10
+        f.DPI.Value = 300
+        Assert.Equal("600", f.PxLangAlt.Text)
+        Assert.Equal(1.0F, f.PixelAnpassung())
+
+        f.OptionLängeÄndern.Checked = True
+        f.LgLangNeu.Text = "10,16"
+        Assert.Equal("1200", f.PxLangNeu.Text)
+        Assert.Equal("800", f.PxKurzNeu.Text)
+        Assert.Equal(2.0F, f.PixelAnpassung())
+
+        f.OptionPixelÄndern.Checked = True
+        f.PxLangNeu.Text = "300"
+        Assert.Equal(Format(2.54, "0.00"), f.LgLangNeu.Text)
+        Assert.Equal(0.5F, f.PixelAnpassung())
+        f.DPI.Value = 150
+        Assert.Equal(Format(5.08, "0.00"), f.LgLangNeu.Text)
+        Assert.Equal("300", f.PxLangNeu.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Unlesbare_Datei_wird_gemeldet()
+        Dim f As Rahmen = Hauptfenster
+        Directory.CreateDirectory(Path.Combine(Heim, "Kaputt"))
+        File.WriteAllText(Path.Combine(Heim, "Kaputt", "kaputt.jpg"), "kein Bild")
+        Assert.Equal({"Lesefehler bei Datei kaputt.jpg"}, FotoWählen("Kaputt", "kaputt.jpg"))
+        Assert.Equal(Global.FotoBeschriften.My.Resources.Lesefehler.Size, BOri.Size)
+    End Sub
+
+End Class
