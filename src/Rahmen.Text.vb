@@ -156,9 +156,8 @@ Partial Public Class Rahmen
         LBox.Visible = False
     End Sub
 
-    ''' <summary>Opens the pattern adjustment of the current element, owned by this window.</summary>
+    ''' <summary>Opens the pattern adjustment of the current element.</summary>
     Private Sub Anpassung_B_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Anpassung_B.Click, m_FüllmusterVerwalten.Click
-        FüllmusterAnp.Owner = Me
         FüllmusterAnp.Show()
         FüllmusterAnp.Activate()
     End Sub

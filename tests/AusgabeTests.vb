@@ -1,3 +1,4 @@
+<Collection("Programm")>
 Public Class AusgabeTests
 
     ''' <summary>Pixels in r whose green differs from the photo's green (128) by more than 60.</summary>

@@ -1,5 +1,6 @@
 Imports System.Drawing.Text
 
+<Collection("Programm")>
 Public Class ExtrasTests
 
     ''' <summary>Opens the style manager by its button, does aktion there and closes it.</summary>

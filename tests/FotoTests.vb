@@ -1,5 +1,6 @@
 Imports System.Reflection
 
+<Collection("Programm")>
 Public Class FotoTests
 
     <Fact>

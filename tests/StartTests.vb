@@ -1,5 +1,6 @@
 Imports Microsoft.Win32
 
+<Collection("Programm")>
 Public Class StartTests
 
     <Fact>

@@ -136,3 +136,25 @@ Public Module TestUmgebung
     End Function
 
 End Module
+
+''' <summary>
+''' All tests share the program's windows; after the last one they are disposed, so that no window
+''' is left for Mono's finalizer, which would lay out its owner after the owner's fonts are gone.
+''' </summary>
+<CollectionDefinition("Programm")>
+Public Class Programm
+    Implements ICollectionFixture(Of ProgrammEnde)
+End Class
+
+Public Class ProgrammEnde
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim formen As Object = Global.FotoBeschriften.My.MyProject.Forms
+        For Each feld In formen.GetType().GetFields().Where(Function(f) GetType(Form).IsAssignableFrom(f.FieldType)).OrderBy(Function(f) f.FieldType Is GetType(Rahmen))
+            Dim f As Form = CType(feld.GetValue(formen), Form)
+            If f IsNot Nothing Then f.Dispose()
+        Next
+    End Sub
+
+End Class

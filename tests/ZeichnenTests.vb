@@ -1,6 +1,7 @@
 Imports System.Globalization
 Imports System.Reflection
 
+<Collection("Programm")>
 Public Class ZeichnenTests
 
     ''' <summary>A new photo, and element IT of variant v in the middle (so its extent does not move it).</summary>
