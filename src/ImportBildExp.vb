@@ -21,6 +21,10 @@ Public Class ImportBildExp
     End Sub
 
     ''' <summary>Default place and size, also as RectWahlExp ("left;top;width;height").</summary>
+    Public Sub SpracheAnpassen()
+        If deutsch Then Text = "Bild wählen (Explorer)" Else Text = "Choose picture (explorer)"
+    End Sub
+
     Public Sub IniImportBildExp()
         SetBounds(3 * RANDABSTAND, 3 * RANDABSTAND, 900, 600)
         RectWahlExp = Rechteck(Me)
@@ -28,7 +32,7 @@ Public Class ImportBildExp
 
     Private Sub ImportBildExp_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         If RectWahlExp = "" Then IniImportBildExp() Else Platzieren(Me, RectWahlExp)
-        If deutsch Then Text = "Bild wählen (Explorer)" Else Text = "Choose picture (explorer)"
+        SpracheAnpassen()
 
         ' Zellenmaße nach ThumbSize (2 = Bild 100 x 75)
         WPic = 50 * ThumbSize

@@ -24,6 +24,10 @@ Public Class ImportBildLst
     End Sub
 
     ''' <summary>Default place and size, also as RectWahlLst ("left;top;width;height").</summary>
+    Public Sub SpracheAnpassen()
+        If deutsch Then Text = "Bild wählen (Liste)" Else Text = "Choose picture (list)"
+    End Sub
+
     Public Sub IniImportBildLst()
         SetBounds(3 * RANDABSTAND, 3 * RANDABSTAND, 640, 330)
         RectWahlLst = Rechteck(Me)
@@ -31,7 +35,7 @@ Public Class ImportBildLst
 
     Private Sub ImportBildLst_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         If RectWahlLst = "" Then IniImportBildLst() Else Platzieren(Me, RectWahlLst)
-        If deutsch Then Text = "Bild wählen (Liste)" Else Text = "Choose picture (list)"
+        SpracheAnpassen()
 
         DL.deutsch = deutsch
         DL.muster = "*.jpg"
