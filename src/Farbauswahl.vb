@@ -19,10 +19,8 @@ Public Class Farbauswahl
     Private Ok, Abbruch As New Button
 
     Public Sub New()
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        MaximizeBox = False : MinimizeBox = False : ShowInTaskbar = False
+        Dialogfenster(Me, 390, 190)
         StartPosition = FormStartPosition.CenterParent
-        ClientSize = New Size(390, 190)
         For i As Integer = 0 To Grundfarben.Length - 1
             Dim feld As New Label With {.BackColor = Color.FromArgb(255, Color.FromArgb(Grundfarben(i))), .BorderStyle = BorderStyle.FixedSingle,
                 .Bounds = New Rectangle(10 + (i Mod 8) * 28, 10 + (i \ 8) * 24, 24, 20)}

@@ -19,12 +19,7 @@ Public Class Freischaltung
         Controls.AddRange(New Control() {Produkt, LabelNr, Lizenz, Ok, Abbruch})
         AcceptButton = Ok
         CancelButton = Abbruch
-        ClientSize = New Size(420, 148)
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        MaximizeBox = False
-        MinimizeBox = False
-        ShowInTaskbar = False
-        StartPosition = FormStartPosition.Manual
+        Dialogfenster(Me, 420, 148)
     End Sub
 
     Private Sub Freischaltung_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load

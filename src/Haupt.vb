@@ -133,7 +133,7 @@ Public Module Haupt
     Public WZelle, HZelle, WPic, HPic, PADPAN, HLab As Integer
     Public FSize As Single
     ''' <summary>Names of the installed font families, built by FontExists("").</summary>
-    Private Schriften As New List(Of String)
+    Public ReadOnly Schriften As New List(Of String)
 #End Region
 
     ''' <summary>
@@ -251,6 +251,14 @@ Public Module Haupt
         End Using
         Return Rechteck(f)
     End Function
+
+    ''' <summary>A fixed dialog with the client size w x h, not in the task bar, placed by its Load.</summary>
+    Public Sub Dialogfenster(ByVal f As Form, ByVal w As Integer, ByVal h As Integer)
+        f.ClientSize = New Size(w, h)
+        f.FormBorderStyle = FormBorderStyle.FixedDialog
+        f.MaximizeBox = False : f.MinimizeBox = False : f.ShowInTaskbar = False
+        f.StartPosition = FormStartPosition.Manual
+    End Sub
 
     ''' <summary>Logs the memory the program uses.</summary>
     Public Sub Arbeitsspeicher()

@@ -18,7 +18,8 @@ Partial Public Class Rahmen
         If Not ladenok OrElse VarBesch.SelectedIndex < 0 OrElse VarBesch.SelectedIndex + 1 = TPa(IT).Variante Then Exit Sub
         TPa(IT).Variante = VarBesch.SelectedIndex + 1
         ZeigeBoxUndDemo()
-        TextNeu()
+        TextImBild(IT, "N")
+        EnableButtons(False)
     End Sub
 
     Private Sub BildText_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BildText.TextChanged

@@ -1,5 +1,3 @@
-Imports System.Drawing.Text
-
 ''' <summary>My fonts: which installed fonts are "my fonts" (MyFonts) and whether only those are listed (UseMyFonts).</summary>
 Public Class Schriftarten
     Inherits Form
@@ -17,12 +15,7 @@ Public Class Schriftarten
         Controls.AddRange(New Control() {Liste, NurMeine, Ok, Abbruch})
         AcceptButton = Ok
         CancelButton = Abbruch
-        ClientSize = New Size(360, 468)
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        MaximizeBox = False
-        MinimizeBox = False
-        ShowInTaskbar = False
-        StartPosition = FormStartPosition.Manual
+        Dialogfenster(Me, 360, 468)
     End Sub
 
     ''' <summary>Lists the installed fonts (each name once, sorted), the ones in MyFonts checked.</summary>
@@ -33,11 +26,9 @@ Public Class Schriftarten
         SpracheAnpassen()
         Dim meine As String() = MyFonts.Split(";"c)
         Liste.Items.Clear()
-        Using ifc As New InstalledFontCollection()
-            For Each name As String In ifc.Families.Select(Function(ff) ff.Name).Distinct().OrderBy(Function(n) n)
-                Liste.Items.Add(name, Array.IndexOf(meine, name) >= 0)
-            Next
-        End Using
+        For Each name As String In Schriften.OrderBy(Function(n) n)
+            Liste.Items.Add(name, Array.IndexOf(meine, name) >= 0)
+        Next
         NurMeine.Checked = UseMyFonts
     End Sub
 

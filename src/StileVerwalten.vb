@@ -22,12 +22,7 @@ Public Class StileVerwalten
         Schließen_B.SetBounds(244, 326, 104, 26)
         Controls.AddRange(New Control() {Liste, Anwenden_B, Löschen_B, NameLabel, StilName, Speichern_B, Schließen_B})
         CancelButton = Schließen_B
-        ClientSize = New Size(360, 364)
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        MaximizeBox = False
-        MinimizeBox = False
-        ShowInTaskbar = False
-        StartPosition = FormStartPosition.Manual
+        Dialogfenster(Me, 360, 364)
     End Sub
 
     Private Sub StileVerwalten_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
