@@ -213,8 +213,13 @@ Public Class Dateiliste
         '#############################################################
         Try
             Me.Dateien.Items.Clear()
+            ' Mono raises no SelectedIndexChanged when the list is cleared: the file picked in the
+            ' folder left goes all the same.
+            Dateien_SelectedIndexChanged()
             Dim dirinfo As New DirectoryInfo(cCC)
-            Me.Dateien.Items.AddRange(dirinfo.GetFiles(musteri).Select(Function(f) f.Name).ToArray())
+            For Each fi As FileInfo In dirinfo.GetFiles(musteri)
+                Me.Dateien.Items.Add(fi.Name)
+            Next
             ' Stored with single backslashes so that Splitten can cut and split it.
             trpath = cCC.Replace("\\", "\")
             RaiseEvent TVAfterSel()

@@ -11,15 +11,15 @@ Public Class Freischaltung
     Friend WithEvents Abbruch As New Button()
 
     Public Sub New()
-        Produkt.SetBounds(12, 12, 396, 48)
-        LabelNr.SetBounds(12, 72, 120, 20)
-        Lizenz.SetBounds(136, 70, 272, 20)
-        Ok.SetBounds(208, 110, 96, 26)
-        Abbruch.SetBounds(312, 110, 96, 26)
+        Produkt.SetBounds(12, 12, 396, 72)
+        LabelNr.SetBounds(12, 96, 120, 20)
+        Lizenz.SetBounds(136, 94, 272, 20)
+        Ok.SetBounds(208, 134, 96, 26)
+        Abbruch.SetBounds(312, 134, 96, 26)
         Controls.AddRange(New Control() {Produkt, LabelNr, Lizenz, Ok, Abbruch})
         AcceptButton = Ok
         CancelButton = Abbruch
-        Dialogfenster(Me, 420, 148)
+        Dialogfenster(Me, 420, 172)
     End Sub
 
     Private Sub Freischaltung_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load

@@ -365,22 +365,25 @@ Partial Public Module Haupt
         ' Each line as a path of its own, aligned by its ink width; the lines follow at the font's line spacing.
         Dim zh As Single = gr * ff.GetLineSpacing(tp.Fontstil) / ff.GetEmHeight(tp.Fontstil)
         Dim zeilen As New List(Of GraphicsPath)
+        Dim lw As Single = 0
         For Each zeile As String In tp.Bildtext.Replace(vbCrLf, vbLf).Split(CChar(vbLf))
             Dim zp As New GraphicsPath
             zp.AddString(zeile, ff, CInt(tp.Fontstil), gr, New PointF(0, 0), StringFormat.GenericTypographic)
             zeilen.Add(zp)
+            lw = Math.Max(lw, zp.GetBounds().Width)
         Next
-        Dim lw As Single = zeilen.Max(Function(zp) zp.GetBounds().Width), lh As Single = zh * zeilen.Count
+        Dim lh As Single = zh * zeilen.Count
         ' The text's box is centred on (0, 0).
         Dim box As New RectangleF(-lw / 2, -lh / 2, lw, lh)
         Dim text As New GraphicsPath
         For i As Integer = 0 To zeilen.Count - 1
             Dim zb As RectangleF = zeilen(i).GetBounds()
-            Using m As New Matrix()
-                m.Translate(box.X + tp.Ausrichtung * (lw - zb.Width) / 2 - zb.X, box.Y + i * zh - tp.DeltaY * lh / 200)
-                zeilen(i).Transform(m)
-            End Using
-            text.AddPath(zeilen(i), False)
+            Dim m As New Matrix()
+            m.Translate(box.X + tp.Ausrichtung * (lw - zb.Width) / 2 - zb.X, box.Y + i * zh - tp.DeltaY * lh / 200)
+            zeilen(i).Transform(m)
+            m.Dispose()
+            ' An empty line has no points, and libgdiplus crashes when such a path is added to an empty one.
+            If zeilen(i).PointCount > 0 Then text.AddPath(zeilen(i), False)
         Next
         Dim pad As Single = 0.3F * gr
         Dim RF As Rectangle = Rectangle.Round(RectangleF.Inflate(box, 0.15F * lw + pad, 0.25F * lh + pad))

@@ -171,7 +171,7 @@ Public Module Haupt
                 Case "R" : .SelectionColor = Color.Red
                 Case Else : .SelectionColor = Color.Black
             End Select
-            .SelectionFont = New Font(.Font, If(Stufe = 1, FontStyle.Bold, FontStyle.Regular))
+            .SelectionFont = New Font(.Font, CType(IIf(Stufe = 1, FontStyle.Bold, FontStyle.Regular), FontStyle))
             .AppendText(text & vbLf)
             .ScrollToCaret()
         End With
@@ -180,25 +180,25 @@ Public Module Haupt
     ''' <summary>The n-th part (1-based) of s split at sep, trimmed; "" when there is none.</summary>
     Public Function Token(ByVal s As String, ByVal n As Integer, ByVal sep As String) As String
         Dim teile As String() = s.Split(sep.ToCharArray())
-        If n < 1 OrElse n > teile.Length Then Return ""
+        If n < 1 Or n > teile.Length Then Return ""
         Return teile(n - 1).Trim()
     End Function
 
     ''' <summary>Enlarges the form's font by a tenth per step of formfontindex when scaling is on.</summary>
     Public Sub ScaleFont(ByVal form As Form)
-        If formskalieren <> "J" OrElse formfontindex = 0 Then Exit Sub
+        If formskalieren <> "J" Or formfontindex = 0 Then Exit Sub
         form.Font = New Font(form.Font.FontFamily, form.Font.Size * (1 + 0.1F * formfontindex), form.Font.Style)
     End Sub
 
     ''' <summary>True when the font family is installed; FontExists("") (re)builds the list.</summary>
     Public Function FontExists(ByVal name As String) As Boolean
-        If name = "" OrElse Schriften.Count = 0 Then
+        If name = "" Or Schriften.Count = 0 Then
             Schriften.Clear()
-            Using ifc As New Text.InstalledFontCollection()
-                For Each ff As FontFamily In ifc.Families
-                    If Not Schriften.Contains(ff.Name) Then Schriften.Add(ff.Name)
-                Next
-            End Using
+            Dim ifc As New Text.InstalledFontCollection()
+            For Each ff As FontFamily In ifc.Families
+                If Not Schriften.Contains(ff.Name) Then Schriften.Add(ff.Name)
+            Next
+            ifc.Dispose()
         End If
         Return name <> "" AndAlso Schriften.Contains(name)
     End Function
@@ -208,7 +208,7 @@ Public Module Haupt
         Dim meine As String() = MyFonts.Split(";"c)
         liste.Items.Clear()
         For Each name As String In Schriften
-            If Not UseMyFonts OrElse Array.IndexOf(meine, name) >= 0 Then liste.Items.Add(name)
+            If Not UseMyFonts Or Array.IndexOf(meine, name) >= 0 Then liste.Items.Add(name)
         Next
     End Sub
 
@@ -234,7 +234,7 @@ Public Module Haupt
 
     ''' <summary>The window's place and size as "left;top;width;height".</summary>
     Public Function Rechteck(ByVal f As Form) As String
-        Dim r As Rectangle = If(f.WindowState = FormWindowState.Normal, f.Bounds, f.RestoreBounds)
+        Dim r As Rectangle = IIf(f.WindowState = FormWindowState.Normal, f.Bounds, f.RestoreBounds)
         Return r.Left & ";" & r.Top & ";" & r.Width & ";" & r.Height
     End Function
 
@@ -246,9 +246,9 @@ Public Module Haupt
 
     ''' <summary>Stores the window's place under name in the program's registry key and returns it.</summary>
     Public Function RechteckMerken(ByVal f As Form, ByVal name As String) As String
-        Using key As RegistryKey = rkey.CreateSubKey("Software\FotoBeschriften")
-            key.SetValue(name, Rechteck(f))
-        End Using
+        Dim key As RegistryKey = rkey.CreateSubKey("Software\FotoBeschriften")
+        key.SetValue(name, Rechteck(f))
+        key.Close()
         Return Rechteck(f)
     End Function
 
@@ -271,23 +271,50 @@ Public Module Haupt
     ''' into the JFIF header (dots per inch), which GDI+ under Mono leaves unset.
     ''' </summary>
     Public Sub SaveCompJPEG(ByVal datei As String, ByVal bmp As Bitmap, ByVal qualität As Long)
-        Dim codec As Imaging.ImageCodecInfo = Imaging.ImageCodecInfo.GetImageEncoders().First(Function(c) c.FormatID = Imaging.ImageFormat.Jpeg.Guid)
-        Using parameter As New Imaging.EncoderParameters(1), datenstrom As New MemoryStream()
-            parameter.Param(0) = New Imaging.EncoderParameter(Imaging.Encoder.Quality, qualität)
-            bmp.Save(datenstrom, codec, parameter)
-            Dim daten As Byte() = datenstrom.ToArray()
-            If Text.Encoding.ASCII.GetString(daten, 6, 4) = "JFIF" Then
-                daten(13) = 1
-                daten(14) = CByte(CInt(bmp.HorizontalResolution) \ 256) : daten(15) = CByte(CInt(bmp.HorizontalResolution) Mod 256)
-                daten(16) = CByte(CInt(bmp.VerticalResolution) \ 256) : daten(17) = CByte(CInt(bmp.VerticalResolution) Mod 256)
-            End If
-            File.WriteAllBytes(datei, daten)
-        End Using
+        Dim codec As Imaging.ImageCodecInfo = Nothing
+        For Each c As Imaging.ImageCodecInfo In Imaging.ImageCodecInfo.GetImageEncoders()
+            If c.FormatID = Imaging.ImageFormat.Jpeg.Guid Then codec = c
+        Next
+        Dim parameter As New Imaging.EncoderParameters(1)
+        Dim datenstrom As New MemoryStream()
+        parameter.Param(0) = New Imaging.EncoderParameter(Imaging.Encoder.Quality, qualität)
+        bmp.Save(datenstrom, codec, parameter)
+        Dim daten As Byte() = datenstrom.ToArray()
+        datenstrom.Dispose()
+        parameter.Dispose()
+        If Text.Encoding.ASCII.GetString(daten, 6, 4) = "JFIF" Then
+            daten(13) = 1
+            daten(14) = CByte(CInt(bmp.HorizontalResolution) \ 256) : daten(15) = CByte(CInt(bmp.HorizontalResolution) Mod 256)
+            daten(16) = CByte(CInt(bmp.VerticalResolution) \ 256) : daten(17) = CByte(CInt(bmp.VerticalResolution) Mod 256)
+        End If
+        File.WriteAllBytes(datei, daten)
     End Sub
 
-    ''' <summary>Opens a file or an address with the program the system has for it.</summary>
+    ''' <summary>
+    ''' Opens a file or an address with the program the system has for it (on Linux through
+    ''' xdg-open, whose error code tells that it found none). A failure is written to the log.
+    ''' </summary>
     Public Sub ShellExecute(ByVal hwnd As Integer, ByVal verb As String, ByVal datei As String, ByVal params As String, ByVal dir As String, ByVal show As Integer)
-        Process.Start(datei)
+        Dim ok As Boolean = True
+        Try
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Dim psi As New ProcessStartInfo("xdg-open", """" & datei & """")
+                psi.UseShellExecute = False
+                Dim p As Process = Process.Start(psi)
+                ' A browser that starts keeps the opener running; one that finds nothing ends at once.
+                If p.WaitForExit(2000) Then ok = (p.ExitCode = 0)
+            Else
+                Process.Start(datei)
+            End If
+        Catch
+            ok = False
+        End Try
+        If ok Then
+            WriteProt(verb & " " & datei)
+        Else
+            If deutsch Then Kom = "Konnte nicht geöffnet werden: " Else Kom = "Could not be opened: "
+            WriteProt(Kom & datei, 0, "R")
+        End If
     End Sub
 
 End Module

@@ -31,15 +31,18 @@ Public Class Protokoll
         If RectProt = "" Then IniProtokoll() Else Platzieren(Me, RectProt)
     End Sub
 
+    ''' <summary>Set when Rahmen closes the program: the log goes with it and ProtShow stays.</summary>
+    Friend Ende As Boolean
+
     ''' <summary>
     ''' Keeps RectProt (and its registry value) current. The log must survive, since
-    ''' m_AnzeigeProtokoll only toggles Visible: a close by the user hides the window.
+    ''' m_AnzeigeProtokoll only toggles Visible: the close box hides the window as the menu does.
     ''' </summary>
     Private Sub Protokoll_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         RectProt = RechteckMerken(Me, "RectProt")
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
-            Hide()
+            If Ende Or Not Visible Then Hide() Else Rahmen.m_AnzeigeProtokoll.PerformClick()
         End If
     End Sub
 

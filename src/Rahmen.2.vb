@@ -320,26 +320,26 @@ Partial Public Class Rahmen
             ' RAHMEN 3D
 
             D3.Variante = SubKey.GetValue("D3Variante", "4")
-            WriteProt("D2_Variante=" & D3.Variante, 1)
+            WriteProt("D3_Variante=" & D3.Variante, 1)
 
             D3.Muster = SubKey.GetValue("D3Muster", "2")
-            WriteProt("D2_Muster=" & D3.Muster)
+            WriteProt("D3_Muster=" & D3.Muster)
             D3.Farbton = SubKey.GetValue("D3Rahmenfarbton", "0")
-            WriteProt("D2_Rahmenfarbton=" & D3.Farbton)
+            WriteProt("D3_Rahmenfarbton=" & D3.Farbton)
 
             D3.KFarbe = SubKey.GetValue("D3KFarbe", False)
-            WriteProt("D2_KFarbe=" & D3.KFarbe)
+            WriteProt("D3_KFarbe=" & D3.KFarbe)
             D3.HFarbe = SubKey.GetValue("D3HFarbe", False)
-            WriteProt("D2_HFarbe=" & D3.HFarbe)
+            WriteProt("D3_HFarbe=" & D3.HFarbe)
             varwert = SubKey.GetValue("D3Füllfarbe", "255,170,0")
             ra = CShort(Haupt.Token(varwert, 1, ","))
             rg = CShort(Haupt.Token(varwert, 2, ","))
             rb = CShort(Haupt.Token(varwert, 3, ","))
             D3.Füllfarbe = Color.FromArgb(ra, rg, rb)
-            WriteProt("D2_Füllfarbe=" & varwert)
+            WriteProt("D3_Füllfarbe=" & varwert)
 
             D3.Transparenz = SubKey.GetValue("D3Transparenz", 128)
-            WriteProt("D2_Transparenz=" & D3.Transparenz)
+            WriteProt("D3_Transparenz=" & D3.Transparenz)
 
             ' RAHMEN SCHALTFLÄCHE
 
@@ -481,7 +481,9 @@ Partial Public Class Rahmen
             GR0.SmoothingMode = SmoothingMode.AntiAlias
 
             FontsAuflisten(LBox)
-            StileEinlesen() : Tip.Width = 318 : Tip.Height = 196
+            ' The tip panel holds its text box with equal margins, also where the form's font
+            ' scaling has enlarged the box (Mono's substitute font is wider).
+            StileEinlesen() : Tip.Width = TB.Left + TB.Right : Tip.Height = TB.Top + TB.Bottom
 
             Anpassung_B.Top = 480
             Anpassung_B.Left = 317

@@ -144,7 +144,8 @@ Partial Public Class Rahmen
             streamwriter.WriteLine("")
 
             ' Text blocks run from 1 to ITe; none are written when ITe is below 1. The shared IT
-            ' is left at ITe afterwards.
+            ' is the current element again afterwards.
+            Dim ITalt As Integer = IT
             For i = 1 To ITe
                 IT = i
                 streamwriter.WriteLine("Nr=" & IT)
@@ -231,6 +232,7 @@ Partial Public Class Rahmen
                     streamwriter.WriteLine("")
                 End If
             Next
+            IT = ITalt
 
             streamwriter.Close()
 

@@ -52,10 +52,11 @@ Partial Public Class Rahmen
                 If VName = "BP.DY2" Then BP.Skald = CType(PValue, Integer)
 
                 ' Each "Nr" line selects the entry that all following TP, D2, D3, SB and UT lines
-                ' write to, so it must come before them. Tuning is reset first, so an entry
-                ' without a TP.Tuning line gets "0/0/0" rather than leftover values.
+                ' write to, so it must come before them. The entry starts from the defaults, as a
+                ' new one does; Tuning is reset, so an entry without a TP.Tuning line gets "0/0/0".
                 If VName = "Nr" Then
                     IT = CType(PValue, Integer)
+                    ParDefToArr("TP")
                     TPa(IT).Tuning = "0/0/0"
                 End If
                 If VName = "TP.Variante" Then
@@ -316,11 +317,10 @@ Partial Public Class Rahmen
     End Sub
 
     ''' <summary>
-    ''' End stops the program at once, without FormClosing or other closing events of the open
-    ''' forms.
+    ''' Closes the main window as its close box does, so FormClosing writes the settings back.
     ''' </summary>
     Private Sub Beenden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_Beenden.Click
-        End                     'Verlasse das Programm
+        Close()                 'Verlasse das Programm
     End Sub
 
     Private Sub m_MeineFonts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_SchriftartenVerwalten.Click 'Schriftarten verwalten

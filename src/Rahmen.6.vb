@@ -192,6 +192,7 @@ Partial Public Class Rahmen
     End Sub
     Private Sub Rahmen_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Hilfe.Close()
+        Protokoll.Ende = True
         Protokoll.Close()
         Vorschau.Close()
         ImportBildLst.Close()
@@ -415,7 +416,7 @@ Partial Public Class Rahmen
     Private Sub m_SystemInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles m_SystemInfo.Click
         SystemInfo.ShowDialog()
     End Sub
-    Private Sub HS1_Click() Handles HS1.Click
+    Private Sub HS1_Click() Handles HS1.Click, m_Hilfe.Click
         ' The topic code is set before Hilfe is shown.
         Haupt.hilfecode = curhelp
         Hilfe.Show()

@@ -184,10 +184,15 @@ Partial Public Class Rahmen
     Private Sub Korrigieren_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Korrigieren_B.Click, m_Korrigieren.Click
         Dim menü As New ContextMenuStrip()
         For i As Integer = 1 To ITe
-            Dim nr As Integer = i
-            menü.Items.Add(nr & ": " & TPa(nr).Bildtext.Replace(vbCrLf, " "), Nothing, Sub() ElementKorrigieren(nr))
+            Dim eintrag As ToolStripItem = menü.Items.Add(i & ": " & TPa(i).Bildtext.Replace(vbCrLf, " "))
+            eintrag.Tag = i
+            AddHandler eintrag.Click, AddressOf Eintrag_Click
         Next
         menü.Show(Korrigieren_B, New Point(0, Korrigieren_B.Height))
+    End Sub
+
+    Private Sub Eintrag_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ElementKorrigieren(CType(sender, ToolStripItem).Tag)
     End Sub
 
     ''' <summary>Element nr becomes the current one, its values come back into the controls.</summary>
@@ -207,14 +212,12 @@ Partial Public Class Rahmen
 
     Private Sub m_Sprache_Click(ByVal sender As Object, ByVal e As EventArgs) Handles m_Sprache_0.Click, m_Sprache_1.Click
         deutsch = (sender Is m_Sprache_0)
-        sprache = If(deutsch, "0", "1")
+        sprache = IIf(deutsch, "0", "1")
         m_Sprache_0.Checked = deutsch : m_Sprache_1.Checked = Not deutsch
         WriteProt("Sprache=" & sprache, 1, "B")
         SpracheAnpassen()
-        For Each f As Form In Application.OpenForms
-            Dim m As Reflection.MethodInfo = f.GetType().GetMethod("SpracheAnpassen")
-            If f IsNot Me AndAlso m IsNot Nothing Then m.Invoke(f, Nothing)
-        Next
+        Protokoll.SpracheAnpassen() : Vorschau.SpracheAnpassen() : Hilfe.SpracheAnpassen()
+        FüllmusterAnp.SpracheAnpassen() : ImportBildExp.SpracheAnpassen() : ImportBildLst.SpracheAnpassen()
     End Sub
 
     ''' <summary>Rahmen's texts, lists and tip texts in the current language.</summary>
@@ -260,7 +263,7 @@ Partial Public Class Rahmen
             {m_ParameterZurücksetzen, "Grafikparameter &zurücksetzen", "Reset &graphic parameters"},
             {m_StileZurücksetzen, "Stile zurücksetzen", "Reset st&yles"}, {m_Fragen, "&?", "&?"}, {m_Lizenz, "&Lizenz", "&Licence"},
             {m_Hilfe, "&Hilfe", "&Help"}, {m_SystemInfo, "&SystemInfo", "&System info"}, {m_Info, "&Info", "&About"}}
-        Dim spalte As Integer = If(deutsch, 1, 2)
+        Dim spalte As Integer = IIf(deutsch, 1, 2)
         For i As Integer = 0 To texte.GetUpperBound(0)
             texte(i, 0).Text = texte(i, spalte)
         Next

@@ -15,9 +15,4 @@ Partial Public Class Rahmen
         Demo.ShowDialog()
     End Sub
 
-    Private Sub m_Hilfe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles m_Hilfe.Click
-        Haupt.hilfecode = curhelp
-        Hilfe.Show()
-    End Sub
-
 End Class

@@ -38,18 +38,20 @@ Partial Public Class Rahmen
         BildGewählt()
     End Sub
 
-    ''' <summary>Paper format and cut position: crop again.</summary>
+    ''' <summary>Paper format and cut position: crop again; the new values start from the crop. The last preview no longer holds.</summary>
     Private Sub Zuschnitt_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LANG.ValueChanged, KURZ.ValueChanged, SchnittPos.ValueChanged
         If Not ladenok Or Not BildOk Then Exit Sub
         GrafikBeschneiden()
-        LängenUmrechnen("N")
+        LängenUmrechnen("P")
         TextImBild(IT, "N")
+        EnableButtons(False)
     End Sub
 
     ''' <summary>DPI, the typed new length or pixels, and the arrow: recompute Gruppe3.</summary>
     Private Sub Längen_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles DPI.ValueChanged, LgLangNeu.TextChanged, PxLangNeu.TextChanged, Pfeil.Click, Pfeil.Enter
         If Not ladenok Or Not BildOk Then Exit Sub
         LängenUmrechnen("N")
+        EnableButtons(False)
     End Sub
 
     ''' <summary>

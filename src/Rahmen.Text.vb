@@ -15,7 +15,7 @@ Partial Public Class Rahmen
     Private Sub VarBesch_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles VarBesch.SelectedIndexChanged
         ' ComboFüllen refills the list in the other language and selects the same entry again;
         ' that is no change.
-        If Not ladenok OrElse VarBesch.SelectedIndex < 0 OrElse VarBesch.SelectedIndex + 1 = TPa(IT).Variante Then Exit Sub
+        If Not ladenok Or VarBesch.SelectedIndex < 0 Or VarBesch.SelectedIndex + 1 = TPa(IT).Variante Then Exit Sub
         TPa(IT).Variante = VarBesch.SelectedIndex + 1
         ZeigeBoxUndDemo()
         TextImBild(IT, "N")
@@ -24,7 +24,8 @@ Partial Public Class Rahmen
 
     Private Sub BildText_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BildText.TextChanged
         If ladenok Then
-            TPa(IT).Bildtext = BildText.Text
+            ' Enter gives a bare line feed under Mono; the program keeps line breaks as CR LF.
+            TPa(IT).Bildtext = BildText.Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             TextNeu()
         End If
     End Sub
@@ -54,7 +55,7 @@ Partial Public Class Rahmen
 
     Private Sub Fontstil_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Fontstil.CheckedChanged
         If ladenok Then
-            TPa(IT).Fontstil = If(Fontstil.Checked, FontStyle.Bold, FontStyle.Regular)
+            TPa(IT).Fontstil = IIf(Fontstil.Checked, FontStyle.Bold, FontStyle.Regular)
             Fontnamen.Font = New Font(TPa(IT).Fontname, Fontnamen.Font.Size, TPa(IT).Fontstil)
             TextNeu()
         End If
@@ -62,7 +63,7 @@ Partial Public Class Rahmen
 
     Private Sub Ausrichtung_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Ausrichtung.SelectedIndexChanged
         ' As with VarBesch, the refill in the other language is no change.
-        If Not ladenok OrElse Ausrichtung.SelectedIndex < 0 OrElse Ausrichtung.SelectedIndex = TPa(IT).Ausrichtung Then Exit Sub
+        If Not ladenok Or Ausrichtung.SelectedIndex < 0 Or Ausrichtung.SelectedIndex = TPa(IT).Ausrichtung Then Exit Sub
         TPa(IT).Ausrichtung = Ausrichtung.SelectedIndex
         TextNeu()
     End Sub
@@ -164,11 +165,10 @@ Partial Public Class Rahmen
     End Sub
 
     ''' <summary>
-    ''' Shift or Ctrl held: fine steps, which Rahmen_KeyUp turns back into coarse ones. F1 help,
-    ''' F2 licence.
+    ''' Shift or Ctrl held: fine steps, which Rahmen_KeyUp turns back into coarse ones.
     ''' </summary>
     Private Sub Rahmen_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
-        If e.Shift OrElse e.Control Then
+        If e.Shift Or e.Control Then
             Textgröße.Increment = 1
             Effektbreite.Increment = 1
             Transparenz.Increment = 1
@@ -180,8 +180,6 @@ Partial Public Class Rahmen
             KURZ.Increment = 0.1D
             DeltaY.Increment = 1
         End If
-        If e.KeyCode = Keys.F1 Then HS1_Click()
-        If e.KeyCode = Keys.F2 Then m_Lizenz.PerformClick()
     End Sub
 
 #End Region

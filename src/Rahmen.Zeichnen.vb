@@ -7,9 +7,10 @@ Partial Public Class Rahmen
         Box3D_.Visible = (v = 5)
         BoxSB_.Visible = (v = 6)
         BoxUT_.Visible = (v = 7)
-        ' The boxes can be used once a photo is there, like the caption group.
+        ' The boxes can be used once a photo is there, like the caption group (whose Enabled
+        ' reads False under Mono while a dialog is open).
         For Each box As GroupBox In {Box2D_, Box3D_, BoxSB_, BoxUT_}
-            box.Enabled = Gruppe1.Enabled
+            box.Enabled = BildOk
         Next
         ' The "+" beside the pattern spinners belongs to the frame boxes.
         Anpassung_B.Visible = (v >= 4)
@@ -22,9 +23,9 @@ Partial Public Class Rahmen
             Case Else
                 ' Text effects 1..3: a sample of the element's text in the middle of the demo.
                 Try
-                    Using brush As New SolidBrush(SystemColors.Control)
-                        GR0.FillRectangle(brush, 0, 0, DWi, DHi)
-                    End Using
+                    Dim brush As New SolidBrush(SystemColors.Control)
+                    GR0.FillRectangle(brush, 0, 0, DWi, DHi)
+                    brush.Dispose()
                     ZeichneElement(GR0, DWi, DHi, True)
                     PB.Image = BM0
                     EnableButtons(False)
