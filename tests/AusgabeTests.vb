@@ -24,7 +24,7 @@ Public Class AusgabeTests
         f.PxLangNeu.Text = "900"
         Dim m As List(Of String) = Meldungen(Sub()
                                                   f.VarBesch.SelectedIndex = 0
-                                                  f.BildText.Text = "Erster"
+                                                  f.BildText.Text = "Erster" & vbLf & "Zeile"
                                                   f.PosX.Value = 0
                                                   f.PosY.Value = 0
                                                   f.Vorschau_B.PerformClick()
@@ -46,7 +46,8 @@ Public Class AusgabeTests
                                               End Sub)
         Assert.Empty(m)
         Assert.Equal(2, ITe)
-        Assert.True(File.Exists(Path.Combine(Heim, "Ausgabe", "foto_fob.txt")))
+        ' The line break typed (a bare line feed under Mono) keeps the caption on one line of the file.
+        Assert.Contains("TP.Bildtext=Erster|Zeile", File.ReadAllLines(Path.Combine(Heim, "Ausgabe", "foto_fob.txt")))
         Using aus As New Bitmap(Path.Combine(Heim, "Ausgabe", "neu.jpg"))
             Assert.Equal(New Size(900, 600), aus.Size)
             Assert.Equal(150.0F, aus.HorizontalResolution)
@@ -54,6 +55,11 @@ Public Class AusgabeTests
             Assert.InRange(Beschriftet(aus, New Rectangle(450, 300, 450, 300)), 300, Integer.MaxValue)
             Assert.InRange(Beschriftet(aus, New Rectangle(650, 0, 250, 80)), 0, 10)
         End Using
+        ' Reopened, the design has both lines and the later element.
+        FotoWählen("Ausgabe", "foto.jpg", DialogResult.Yes)
+        Assert.Equal(2, ITe)
+        Assert.Equal("Erster" & vbCrLf & "Zeile", TPa(1).Bildtext)
+        Assert.Equal("Zweiter", TPa(2).Bildtext)
     End Sub
 
     <Fact>
@@ -93,12 +99,11 @@ Public Class AusgabeTests
             Assert.Equal({20D, 10D, 30D}, {f.LANG.Value, f.KURZ.Value, f.SchnittPos.Value})
             For i As Integer = 1 To 2
                 Assert.Equal(tp(i - 1), TPa(i))
-                Select Case paar(i - 1)
-                    Case 4 : Assert.Equal(d2(i - 1), D2a(i))
-                    Case 5 : Assert.Equal(d3(i - 1), D3a(i))
-                    Case 6 : Assert.Equal(sb(i - 1), SBa(i))
-                    Case 7 : Assert.Equal(ut(i - 1), UTa(i))
-                End Select
+                ' The frame kinds the element's block lacks are the defaults, as for a new element.
+                Assert.Equal(If(paar(i - 1) = 4, d2(i - 1), Haupt.D2), D2a(i))
+                Assert.Equal(If(paar(i - 1) = 5, d3(i - 1), Haupt.D3), D3a(i))
+                Assert.Equal(If(paar(i - 1) = 6, sb(i - 1), Haupt.SB), SBa(i))
+                Assert.Equal(If(paar(i - 1) = 7, ut(i - 1), Haupt.UT), UTa(i))
             Next
             Assert.True(f.Ausgeben_B.Enabled)
         Next
@@ -160,6 +165,8 @@ Public Class AusgabeTests
         f.ElementKorrigieren(1)
         Assert.True(f.Korrektur.Visible)
         Assert.Equal("Eins", f.BildText.Text)
+        ' Writing the correction file on output leaves element 1 the current one.
+        Assert.Empty(Meldungen(Sub() f.FOBAusgeben()))
         f.Textgröße.Value = 90
         f.BildText.Text = "Eins neu"
         Assert.Equal(90.0F, TPa(1).Textgröße)

@@ -54,6 +54,9 @@ Public Class ExtrasTests
         Assert.Equal("Anderer", TPa(2).Bildtext)
         Assert.Equal(5, f.VarBesch.SelectedIndex)
         Assert.Equal(5D, f.ArrangeSB.Value)
+        ' The box of the style's variant is usable at once.
+        Assert.True(f.BoxSB_.Visible)
+        Assert.True(f.BoxSB_.Enabled)
 
         Stilfenster(Sub(s)
                         s.Liste.SelectedItem = "Mein Stil"
@@ -117,18 +120,77 @@ Public Class ExtrasTests
     Public Sub Lizenznummer_wird_abgelehnt_und_Stufe_bleibt()
         Dim f As Rahmen = Hauptfenster
         Dim stufe As String = LIZLEVEL
+        Dim zeilen As New List(Of Boolean)
         Dim m As List(Of String) = Meldungen(Sub() f.m_Lizenz.PerformClick(),
                                              Sub(d)
                                                  Dim w As Freischaltung = CType(d, Freischaltung)
+                                                 ' All four lines of the product show, in both languages.
+                                                 For Each sprache As Boolean In {False, True}
+                                                     deutsch = sprache
+                                                     w.SpracheAnpassen()
+                                                     zeilen.Add(TextRenderer.MeasureText(w.Produkt.Text, w.Produkt.Font).Height <= w.Produkt.Height)
+                                                 Next
                                                  w.Lizenz.Text = "1234-5678-9012"
                                                  w.Ok.PerformClick()
                                                  w.Abbruch.PerformClick()
                                              End Sub)
+        Assert.Equal({True, True}, zeilen)
         Assert.Single(m)
         Assert.StartsWith("Die Lizenznummer wurde nicht angenommen", m(0))
         Assert.Equal(stufe, LIZLEVEL)
         Assert.True(f.m_Lizenz.Enabled)
         Assert.True(f.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Fuellmuster_anpassen_und_neues_Muster_setzt_es_zurueck()
+        Dim f As Rahmen = Hauptfenster
+        Foto("Muster", "f.jpg", 600, 400)
+        FotoWählen("Muster", "f.jpg")
+        Assert.Empty(Meldungen(Sub() f.VarBesch.SelectedIndex = 3))
+        Dim fenster As FüllmusterAnp = Global.FotoBeschriften.My.MyProject.Forms.FüllmusterAnp
+        For Each öffnen As Action In {Sub() f.Anpassung_B.PerformClick(), Sub() f.m_FüllmusterVerwalten.PerformClick()}
+            Assert.Empty(Meldungen(öffnen))
+            fenster = Global.FotoBeschriften.My.MyProject.Forms.FüllmusterAnp
+            Assert.True(fenster.Visible)
+            Dim regler As TrackBar() = fenster.Controls.OfType(Of TrackBar)().ToArray()
+            Assert.Empty(Meldungen(Sub()
+                                       regler(0).Value = 20
+                                       regler(2).Value = -30
+                                   End Sub))
+            Assert.Equal("20/0/-30", TPa(IT).Tuning)
+            ' A new pattern starts unadjusted and closes the window.
+            Assert.Empty(Meldungen(Sub() f.Muster2D.Value += 1))
+            Assert.Equal("0/0/0", TPa(IT).Tuning)
+            Assert.False(fenster.Visible)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Fensterlayout_und_Stile_zuruecksetzen()
+        Dim f As Rahmen = Hauptfenster
+        Dim p As Protokoll = Global.FotoBeschriften.My.MyProject.Forms.Protokoll
+        p.SetBounds(5, 5, 200, 150)
+        RectProt = RechteckMerken(p, "RectProt")
+        f.m_FensterRücksetzen.PerformClick()
+        Assert.Equal("", Schlüssel().GetValue("RectProt"))
+        Assert.NotEqual(New Rectangle(5, 5, 200, 150), p.Bounds)
+        Assert.Equal(Rechteck(p), RectProt)
+
+        ' Answered Yes: the old file is kept as .old and the default styles are read.
+        Dim alt As String() = {"Alter Stil;1"}
+        File.WriteAllLines(UserAppDataStile, alt)
+        Dim exe As String = ExeDataStile
+        ExeDataStile = Path.Combine(Path.GetDirectoryName(GetType(Rahmen).Assembly.Location), "FBStile.txt")
+        Try
+            Dim m As List(Of String) = Meldungen(Sub() f.m_StileZurücksetzen.PerformClick(), antwort:=DialogResult.Yes)
+            Assert.Single(m)
+            Assert.Equal(alt, File.ReadAllLines(UserAppDataStile & ".old"))
+            Assert.Equal(3, Stile.Count)
+            Assert.Equal(File.ReadAllLines(ExeDataStile).Where(Function(z) z.Trim() <> ""), Stile)
+        Finally
+            ExeDataStile = exe
+        End Try
     End Sub
 
 End Class

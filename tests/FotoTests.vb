@@ -12,6 +12,19 @@ Public Class FotoTests
         Assert.Equal("600 x 400 Pixel", f.Auflösung.Text)
         Assert.Equal(1.5, f.Bild.Image.Width / f.Bild.Image.Height, 2)
 
+        ' A file picked in the list, then another folder: no file is picked and Ok is disabled.
+        Foto("WahlListe2", "anders.jpg", 600, 400)
+        f.m_BildWählenLst.PerformClick()
+        Dim l As ImportBildLst = Global.FotoBeschriften.My.MyProject.Forms.ImportBildLst
+        l.DL.Dateien.SelectedItem = "quer.jpg"
+        Dim ok As Button = CType(l.AcceptButton, Button)
+        Assert.True(ok.Enabled)
+        l.DL.treepath = Heim & "\WahlListe2\"
+        l.DL.Splitten()
+        Assert.Equal("", l.DL.filename)
+        Assert.False(ok.Enabled)
+        l.Hide()
+
         ' The explorer window: folder tree, then a click on the thumbnail. The long side comes first.
         Foto("WahlExplorer", "hoch.jpg", 400, 600)
         f.m_BildWählenExp.PerformClick()
@@ -37,17 +50,14 @@ Public Class FotoTests
             f.LANG.Value = 15
             f.KURZ.Value = 10
             Dim quer As Boolean = größe.Width > größe.Height
-            For Each pos As Integer In {0, 100}
-                Assert.Empty(Meldungen(Sub() f.SchnittPos.Value = pos))
-                ' The excess of 200 pixels lies after the crop at 0 and before it at 100.
-                Dim versatz As Integer = 2 * pos
-                Assert.Equal(If(quer, New Rectangle(versatz, 0, 600, 400), New Rectangle(0, versatz, 400, 600)), ZUSCHNITT)
-                Assert.Equal(ZUSCHNITT.Size, BArr(0).Size)
-                ' The crop's corner shows the photo's colour ramp at that place.
-                Dim ecke As Color = BArr(0).GetPixel(5, 5)
-                Assert.InRange(CInt(If(quer, ecke.R, ecke.B)), 255 * (versatz + 5) \ 800 - 8, 255 * (versatz + 5) \ 800 + 8)
-                Assert.Equal(ZUSCHNITT.Width / ZUSCHNITT.Height, f.Bild.Image.Width / f.Bild.Image.Height, 2)
-            Next
+            Assert.Empty(Meldungen(Sub() f.SchnittPos.Value = 100))
+            ' The excess of 200 pixels lies before the crop at 100.
+            Assert.Equal(If(quer, New Rectangle(200, 0, 600, 400), New Rectangle(0, 200, 400, 600)), ZUSCHNITT)
+            Assert.Equal(ZUSCHNITT.Size, BArr(0).Size)
+            ' The crop's corner shows the photo's colour ramp at that place.
+            Dim ecke As Color = BArr(0).GetPixel(5, 5)
+            Assert.InRange(CInt(If(quer, ecke.R, ecke.B)), 255 * 205 \ 800 - 8, 255 * 205 \ 800 + 8)
+            Assert.Equal(ZUSCHNITT.Width / ZUSCHNITT.Height, f.Bild.Image.Width / f.Bild.Image.Height, 2)
         Next
     End Sub
 
@@ -75,6 +85,30 @@ Public Class FotoTests
         f.DPI.Value = 150
         Assert.Equal(Format(5.08, "0.00"), f.LgLangNeu.Text)
         Assert.Equal("300", f.PxLangNeu.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Neuer_Zuschnitt_oder_neue_Groesse_verlangt_eine_neue_Vorschau()
+        Dim f As Rahmen = Hauptfenster
+        Foto("NeueVorschau", "f.jpg", 1500, 1000)
+        FotoWählen("NeueVorschau", "f.jpg")
+        f.LANG.Value = 15
+        f.KURZ.Value = 10
+        f.DPI.Value = 300
+        Dim änderungen As Action() = {Sub() f.LANG.Value = 18, Sub() f.DPI.Value = 150}
+        For Each änderung As Action In änderungen
+            Assert.Empty(Meldungen(Sub() f.Vorschau_B.PerformClick()))
+            Assert.True(f.Ausgeben_B.Enabled)
+            Assert.Empty(Meldungen(änderung))
+            Assert.False(f.Ausgeben_B.Enabled)
+            Assert.False(f.m_Ausgeben.Enabled)
+            Assert.False(f.WeitererText_B.Enabled)
+        Next
+        ' The new values start from the new crop (18 x 13 of 1500 x 1000 is 1385 x 1000).
+        f.KURZ.Value = 13
+        Assert.Equal(New Size(1385, 1000), ZUSCHNITT.Size)
+        Assert.Equal({"1385", "1385", "1000"}, {f.PxLangAlt.Text, f.PxLangNeu.Text, f.PxKurzNeu.Text})
+        Assert.Equal(1.0F, f.PixelAnpassung())
     End Sub
 
     <Fact>

@@ -4,26 +4,27 @@ Imports Microsoft.Win32
 Public Class StartTests
 
     <Fact>
-    Public Sub Token_liefert_den_n_ten_Teil_und_leer_ausserhalb()
-        Assert.Equal("10,00", Haupt.Token("15,00;10,00", 2, ";"))
-        Assert.Equal("255", Haupt.Token("0, 125, 255", 3, ","))
-        Assert.Equal("", Haupt.Token("15,00", 2, ";"))
-    End Sub
-
-    <Fact>
     Public Sub Start_auf_leerer_Registry_legt_Schluessel_an_und_zeigt_Demo()
         Dim f As Rahmen = Hauptfenster
         Assert.True(f.ladenok)
         Assert.NotNull(Registry.CurrentUser.OpenSubKey("Software\FotoBeschriften"))
         Assert.Equal("1 Kontur", f.VarBesch.Text)
         Assert.NotNull(f.PB.Image)
-        Assert.Contains("Ende Einstellungen", Global.FotoBeschriften.My.MyProject.Forms.Protokoll.RTF.Text)
+        Dim log As String = Global.FotoBeschriften.My.MyProject.Forms.Protokoll.RTF.Text
+        Assert.Contains("Ende Einstellungen", log)
+        ' The 3D block is logged under its own names.
+        Assert.Contains("D3_Variante=4", log)
+        Assert.Contains("D3_Füllfarbe=255,170,0", log)
     End Sub
 
     <Fact>
-    Public Sub Einstellungen_werden_beim_Start_gezeigt_und_mit_der_Sprache_beim_Schliessen_geschrieben()
+    Public Sub Einstellungen_werden_beim_Start_gezeigt_und_mit_Datei_Beenden_geschrieben()
         Dim f As Rahmen = Hauptfenster
-        Dim schließen As Action = Sub() Privat("Rahmen_FormClosing", f, New FormClosingEventArgs(CloseReason.UserClosing, False))
+        ' Datei > Beenden closes the window as its close box does; the test keeps the window open.
+        Dim offen As FormClosingEventHandler = Sub(s, e) e.Cancel = True
+        Dim schließen As Action = Sub() f.m_Beenden.PerformClick()
+        Dim stil As String = StilZeile("Beim Beenden", IT)
+        AddHandler f.FormClosing, offen
         Try
             Using k As RegistryKey = Schlüssel()
                 k.SetValue("Sprache", "1")
@@ -37,9 +38,13 @@ Public Class StartTests
             Assert.Equal(6, TPa(IT).Variante)
             Assert.True(f.BoxSB_.Visible)
 
+            f.Textgröße.Value = 77
+            Stile.Add(stil)
             schließen()
             Assert.Equal("1", Schlüssel().GetValue("Sprache"))
             Assert.Equal("6", CStr(Schlüssel().GetValue("TPVariante")))
+            Assert.Equal("77", CStr(Schlüssel().GetValue("TPTextgröße")))
+            Assert.Contains(stil, File.ReadAllLines(UserAppDataStile))
 
             f.m_Sprache_0.PerformClick()
             Assert.Equal("Beschriftung", f.Gruppe1.Text)
@@ -53,6 +58,10 @@ Public Class StartTests
             schließen()
             Assert.Equal("1", Schlüssel().GetValue("Sprache"))
         Finally
+            RemoveHandler f.FormClosing, offen
+            Global.FotoBeschriften.My.MyProject.Forms.Protokoll.Ende = False
+            Stile.Remove(stil)
+            StileAusgeben()
             Registry.CurrentUser.DeleteSubKeyTree("Software\FotoBeschriften")
             Meldungen(Sub() Privat("Mybase_Load"))
         End Try

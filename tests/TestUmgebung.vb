@@ -6,7 +6,8 @@ Imports Microsoft.Win32
 
 ''' <summary>
 ''' Starts the program's main window once, as My.Application does, on an empty registry key (the
-''' test command points MONO_REGISTRY_PATH and the user folders at a fresh temporary folder).
+''' test command points HOME, where Mono keeps the registry, and the user folders at a fresh
+''' temporary folder).
 ''' </summary>
 Public Module TestUmgebung
 
@@ -41,6 +42,11 @@ Public Module TestUmgebung
     Public Function Privat(ByVal name As String, ByVal ParamArray args() As Object) As Object
         Return GetType(Rahmen).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Hauptfenster, args)
     End Function
+
+    ''' <summary>Raises an event of a control as the user's click, mouse button or key does (its On... method).</summary>
+    Public Sub Auslösen(ByVal ctrl As Control, ByVal methode As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctrl, {e})
+    End Sub
 
     ''' <summary>
     ''' Runs all the time, so that no message box can block the run: it answers every message box

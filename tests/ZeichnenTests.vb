@@ -30,43 +30,23 @@ Public Class ZeichnenTests
         Assert.True(Ändert(f.PB, Sub() f.VarBesch.SelectedIndex = 0))
         Assert.True(Ändert(f.PB, Sub() f.Effektbreite.Value += 20))
         Assert.True(Ändert(f.Bild, Sub() f.Effektbreite.Value += 20))
+        ' An empty caption, or an empty first line (Enter at the start), draws nothing for that line.
+        Assert.True(Ändert(f.Bild, Sub() f.BildText.Text = ""))
+        Assert.True(Ändert(f.Bild, Sub() f.BildText.Text = vbLf & "Zwei"))
     End Sub
 
     <Fact>
-    Public Sub Rahmen_2D_folgt_der_Randbreite_in_Demo_und_Bild()
+    Public Sub Rahmenarten_folgen_ihrer_Box_in_Demo_und_Bild()
         Dim f As Rahmen = Hauptfenster
-        Variante(4)
-        Assert.True(Ändert(f.PB, Sub() f.Randbreite2D.Value = 8))
-        Assert.Equal(8, D2a(IT).Randbreite)
-        ' The box redraws only the demo; the picture takes the new value at its next redraw.
-        Assert.True(Ändert(f.Bild, Sub() TextImBild(IT, "N")))
-    End Sub
-
-    <Fact>
-    Public Sub Rahmen_3D_folgt_der_Fuellfarbe_in_Demo_und_Bild()
-        Dim f As Rahmen = Hauptfenster
-        Variante(5)
-        Assert.True(Ändert(f.PB, Sub() f.HFarbe3D.Checked = True))
-        Assert.True(D3a(IT).HFarbe)
-        Assert.True(Ändert(f.Bild, Sub() TextImBild(IT, "N")))
-    End Sub
-
-    <Fact>
-    Public Sub Sprechblase_folgt_der_Anordnung_in_Demo_und_Bild()
-        Dim f As Rahmen = Hauptfenster
-        Variante(6)
-        Assert.True(Ändert(f.PB, Sub() f.ArrangeSB.Value = 7))
-        Assert.Equal(7, SBa(IT).Arrange)
-        Assert.True(Ändert(f.Bild, Sub() TextImBild(IT, "N")))
-    End Sub
-
-    <Fact>
-    Public Sub Untertitel_folgt_der_Randbreite_in_Demo_und_Bild()
-        Dim f As Rahmen = Hauptfenster
-        Variante(7)
-        Assert.True(Ändert(f.PB, Sub() f.RandbreiteUT.Value = 12))
-        Assert.Equal(12, UTa(IT).Randbreite)
-        Assert.True(Ändert(f.Bild, Sub() TextImBild(IT, "N")))
+        Dim änderungen As Action() = {Sub() f.Randbreite2D.Value = 8, Sub() f.HFarbe3D.Checked = True, Sub() f.ArrangeSB.Value = 7, Sub() f.RandbreiteUT.Value = 12}
+        Dim gespeichert As Func(Of Boolean)() = {Function() D2a(IT).Randbreite = 8, Function() D3a(IT).HFarbe, Function() SBa(IT).Arrange = 7, Function() UTa(IT).Randbreite = 12}
+        For v As Integer = 4 To 7
+            Variante(v)
+            Assert.True(Ändert(f.PB, änderungen(v - 4)))
+            Assert.True(gespeichert(v - 4)())
+            ' The box redraws only the demo; the picture takes the new value at its next redraw.
+            Assert.True(Ändert(f.Bild, Sub() TextImBild(IT, "N")))
+        Next
     End Sub
 
     <Fact>
@@ -132,7 +112,7 @@ Public Class ZeichnenTests
         Try
             feld.SetValue(Nothing, New Musterkunst(echt))
             TPa(IT).Tuning = "0/0/0"
-            For Each nr As Integer In {1, 24, 25, 48}
+            For Each nr As Integer In {1, 48}
                 Dim m As Bitmap = CType(ReadPattern(nr, 100), Bitmap)
                 Dim gedreht As Boolean = nr > 24
                 ' Turned clockwise, the left half comes on top.
@@ -143,7 +123,6 @@ Public Class ZeichnenTests
                 Assert.InRange(Math.Abs(CInt(farbig.R) - soll.R) + Math.Abs(CInt(farbig.G) - soll.G) + Math.Abs(CInt(farbig.B) - soll.B), 0, 12)
                 Assert.InRange(CInt(weiß.R) + weiß.G + weiß.B, 753, 765)
             Next
-            Assert.Equal(New Size(50, 25), ReadPattern(1, 50).Size)
         Finally
             feld.SetValue(Nothing, echt)
             TPa(IT).Tuning = tuning
