@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Globalization
 Imports System.Reflection
 
 Partial Public Module Haupt
@@ -47,41 +46,40 @@ Partial Public Module Haupt
     ''' element are kept.
     ''' </summary>
     Public Sub StilAnwenden(ByVal zeile As String, ByVal nr As Integer)
-        Dim f = Function(n As Integer) Token(zeile, n, ";")
         With TPa(nr)
-            .Variante = CInt(f(2))
-            .Fontname = f(3)
+            .Variante = CInt(Token(zeile, 2, ";"))
+            .Fontname = Token(zeile, 3, ";")
             If Not FontExists(.Fontname) Then .Fontname = ERSATZFONT
-            .Ausrichtung = CInt(f(4))
-            .Textgröße = CSng(f(5))
-            .Fontstil = CType(IIf(f(6) = "0", FontStyle.Regular, FontStyle.Bold), FontStyle)
-            .Textfarbe = StilFarbe(f(7))
-            .Effektbreite = CSng(f(8))
-            .Effektfarbe = StilFarbe(f(9))
-            .Transparenz = CInt(f(10))
-            .Winkel = CInt(f(11))
-            .DeltaY = CInt(f(12))
-            .Tuning = f(13)
+            .Ausrichtung = CInt(Token(zeile, 4, ";"))
+            .Textgröße = CSng(Token(zeile, 5, ";"))
+            .Fontstil = CType(IIf(Token(zeile, 6, ";") = "0", FontStyle.Regular, FontStyle.Bold), FontStyle)
+            .Textfarbe = StilFarbe(Token(zeile, 7, ";"))
+            .Effektbreite = CSng(Token(zeile, 8, ";"))
+            .Effektfarbe = StilFarbe(Token(zeile, 9, ";"))
+            .Transparenz = CInt(Token(zeile, 10, ";"))
+            .Winkel = CInt(Token(zeile, 11, ";"))
+            .DeltaY = CInt(Token(zeile, 12, ";"))
+            .Tuning = Token(zeile, 13, ";")
         End With
         With D2a(nr)
-            .Variante = CInt(f(14)) : .Muster = CInt(f(15)) : .Randfarbe = StilFarbe(f(16))
-            .Randbreite = CInt(f(17)) : .HFarbe = CBool(f(18)) : .Füllfarbe = StilFarbe(f(19))
-            .Transparenz = CInt(f(20))
+            .Variante = CInt(Token(zeile, 14, ";")) : .Muster = CInt(Token(zeile, 15, ";")) : .Randfarbe = StilFarbe(Token(zeile, 16, ";"))
+            .Randbreite = CInt(Token(zeile, 17, ";")) : .HFarbe = CBool(Token(zeile, 18, ";")) : .Füllfarbe = StilFarbe(Token(zeile, 19, ";"))
+            .Transparenz = CInt(Token(zeile, 20, ";"))
         End With
         With D3a(nr)
-            .Variante = CInt(f(21)) : .Muster = CInt(f(22)) : .Farbton = CInt(f(23))
-            .KFarbe = CBool(f(24)) : .HFarbe = CBool(f(25)) : .Füllfarbe = StilFarbe(f(26))
-            .Transparenz = CInt(f(27))
+            .Variante = CInt(Token(zeile, 21, ";")) : .Muster = CInt(Token(zeile, 22, ";")) : .Farbton = CInt(Token(zeile, 23, ";"))
+            .KFarbe = CBool(Token(zeile, 24, ";")) : .HFarbe = CBool(Token(zeile, 25, ";")) : .Füllfarbe = StilFarbe(Token(zeile, 26, ";"))
+            .Transparenz = CInt(Token(zeile, 27, ";"))
         End With
         With SBa(nr)
-            .Variante = CInt(f(28)) : .Muster = CInt(f(29)) : .Randfarbe = StilFarbe(f(30))
-            .Randbreite = CInt(f(31)) : .HFarbe = CBool(f(32)) : .Arrange = CInt(f(33))
-            .Füllfarbe = StilFarbe(f(34)) : .Transparenz = CInt(f(35))
+            .Variante = CInt(Token(zeile, 28, ";")) : .Muster = CInt(Token(zeile, 29, ";")) : .Randfarbe = StilFarbe(Token(zeile, 30, ";"))
+            .Randbreite = CInt(Token(zeile, 31, ";")) : .HFarbe = CBool(Token(zeile, 32, ";")) : .Arrange = CInt(Token(zeile, 33, ";"))
+            .Füllfarbe = StilFarbe(Token(zeile, 34, ";")) : .Transparenz = CInt(Token(zeile, 35, ";"))
         End With
         With UTa(nr)
-            .Variante = CInt(f(36)) : .Muster = CInt(f(37)) : .Randfarbe = StilFarbe(f(38))
-            .Randbreite = CInt(f(39)) : .HFarbe = CBool(f(40)) : .Füllfarbe = StilFarbe(f(41))
-            .Transparenz = CInt(f(42))
+            .Variante = CInt(Token(zeile, 36, ";")) : .Muster = CInt(Token(zeile, 37, ";")) : .Randfarbe = StilFarbe(Token(zeile, 38, ";"))
+            .Randbreite = CInt(Token(zeile, 39, ";")) : .HFarbe = CBool(Token(zeile, 40, ";")) : .Füllfarbe = StilFarbe(Token(zeile, 41, ";"))
+            .Transparenz = CInt(Token(zeile, 42, ";"))
         End With
     End Sub
 
@@ -112,15 +110,14 @@ Partial Public Module Haupt
     Public Function ScreenshotAll() As Bitmap
         Dim r As Rectangle = SystemInformation.VirtualScreen
         Dim bmp As New Bitmap(r.Width, r.Height)
-        Using g As Graphics = Graphics.FromImage(bmp)
-            g.CopyFromScreen(r.Location, Point.Empty, r.Size)
-        End Using
+        Dim g As Graphics = Graphics.FromImage(bmp)
+        g.CopyFromScreen(r.Location, Point.Empty, r.Size)
+        g.Dispose()
         Return bmp
     End Function
 
     ''' <summary>Fills the list with what this program runs on (System.Management is not used: Mono lacks it).</summary>
     Public Sub SysInfo(ByVal liste As ListBox)
-        Dim T = Function(de As String, en As String) If(deutsch, de, en)
         Dim laufzeit As String = ".NET Framework"
         Dim mono As Type = Type.GetType("Mono.Runtime")
         If mono IsNot Nothing Then laufzeit = "Mono " & mono.GetMethod("GetDisplayName", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
@@ -128,18 +125,12 @@ Partial Public Module Haupt
         liste.Items.Clear()
         With liste.Items
             .Add(PROGNAME & " " & PROGVERSION)
-            .Add(T("Betriebssystem: ", "Operating system: ") & Environment.OSVersion.VersionString & If(Environment.Is64BitOperatingSystem, " (64 Bit)", " (32 Bit)"))
-            .Add(T("Laufzeit: ", "Runtime: ") & laufzeit & ", CLR " & Environment.Version.ToString())
-            .Add(T("Prozessoren: ", "Processors: ") & Environment.ProcessorCount)
-            .Add(T("Arbeitsspeicher: ", "Memory: ") & (My.Computer.Info.TotalPhysicalMemory \ (1024 * 1024)) & " MB, " & T("frei ", "free ") & (My.Computer.Info.AvailablePhysicalMemory \ (1024 * 1024)) & " MB")
-            .Add(T("Arbeitsspeicher des Programms: ", "Memory used by the program: ") & (Process.GetCurrentProcess().WorkingSet64 \ (1024 * 1024)) & " MB")
-            .Add(T("Bildschirm: ", "Screen: ") & bs.Bounds.Width & " x " & bs.Bounds.Height & ", " & bs.BitsPerPixel & " Bit, " & Screen.AllScreens.Length & T(" Bildschirm(e)", " screen(s)"))
-            .Add(T("Kultur: ", "Culture: ") & CultureInfo.CurrentCulture.DisplayName & " / " & CultureInfo.CurrentUICulture.DisplayName)
-            .Add(T("Benutzer: ", "User: ") & Environment.UserName & " @ " & Environment.MachineName)
-            .Add(T("Programm: ", "Program: ") & Application.ExecutablePath)
-            .Add(T("Benutzerdaten: ", "User data: ") & Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData))
-            .Add(T("Stile: ", "Styles: ") & UserAppDataStile)
-            .Add(T("Temporärer Ordner: ", "Temporary folder: ") & TempPath)
+            .Add(IIf(deutsch, "Betriebssystem: ", "Operating system: ") & Environment.OSVersion.VersionString & IIf(Environment.Is64BitOperatingSystem, " (64 Bit)", " (32 Bit)"))
+            .Add(IIf(deutsch, "Laufzeit: ", "Runtime: ") & laufzeit & ", CLR " & Environment.Version.ToString())
+            .Add(IIf(deutsch, "Prozessoren: ", "Processors: ") & Environment.ProcessorCount)
+            .Add(IIf(deutsch, "Arbeitsspeicher: ", "Memory: ") & (My.Computer.Info.TotalPhysicalMemory \ (1024 * 1024)) & " MB, " & IIf(deutsch, "frei ", "free ") & (My.Computer.Info.AvailablePhysicalMemory \ (1024 * 1024)) & " MB")
+            .Add(IIf(deutsch, "Arbeitsspeicher des Programms: ", "Memory used by the program: ") & (Process.GetCurrentProcess().WorkingSet64 \ (1024 * 1024)) & " MB")
+            .Add(IIf(deutsch, "Bildschirm: ", "Screen: ") & bs.Bounds.Width & " x " & bs.Bounds.Height & ", " & bs.BitsPerPixel & " Bit, " & Screen.AllScreens.Length & IIf(deutsch, " Bildschirm(e)", " screen(s)"))
         End With
     End Sub
 
