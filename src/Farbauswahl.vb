@@ -22,8 +22,10 @@ Public Class Farbauswahl
         Dialogfenster(Me, 390, 190)
         StartPosition = FormStartPosition.CenterParent
         For i As Integer = 0 To Grundfarben.Length - 1
-            Dim feld As New Label With {.BackColor = Color.FromArgb(255, Color.FromArgb(Grundfarben(i))), .BorderStyle = BorderStyle.FixedSingle,
-                .Bounds = New Rectangle(10 + (i Mod 8) * 28, 10 + (i \ 8) * 24, 24, 20)}
+            Dim feld As New Label
+            feld.BackColor = Color.FromArgb(255, Color.FromArgb(Grundfarben(i)))
+            feld.BorderStyle = BorderStyle.FixedSingle
+            feld.Bounds = New Rectangle(10 + (i Mod 8) * 28, 10 + (i \ 8) * 24, 24, 20)
             AddHandler feld.Click, AddressOf Grundfarbe_Click
             Controls.Add(feld)
         Next

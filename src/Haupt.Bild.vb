@@ -9,15 +9,19 @@ Partial Public Module Haupt
     ''' </summary>
     Public Function ImageToBild(ByVal pb As PictureBox, ByVal datei As String, ByVal HI As Integer, ByVal WI As Integer, ByVal TI As Integer, ByVal LI As Integer) As Boolean
         ImageToBild = True
+        Dim fs As FileStream = Nothing
+        Dim img As Image = Nothing
         Try
             ' Über einen Stream gelesen, damit MONO_IOMAP den Pfad umsetzt und die Datei frei bleibt
-            Using fs As New FileStream(datei, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(fs)
-                BOri = New Bitmap(img)
-            End Using
+            fs = New FileStream(datei, FileMode.Open, FileAccess.Read)
+            img = Image.FromStream(fs)
+            BOri = New Bitmap(img)
         Catch
             BOri = New Bitmap(My.Resources.Lesefehler)          'Platzhalter
             ImageToBild = False
         End Try
+        If img IsNot Nothing Then img.Dispose()
+        If fs IsNot Nothing Then fs.Dispose()
         BWidth = BOri.Width
         BHeight = BOri.Height
         BildZeigen(pb, BOri, HI, WI, TI, LI)
@@ -105,10 +109,10 @@ Partial Public Module Haupt
         pb.Left = LI + (WI - pb.Width) \ 2
         pb.Top = TI + (HI - pb.Height) \ 2
         Dim anzeige As New Bitmap(pb.ClientSize.Width, pb.ClientSize.Height)
-        Using g As Graphics = Graphics.FromImage(anzeige)
-            g.InterpolationMode = InterpolationMode.HighQualityBicubic
-            g.DrawImage(bmp, 0, 0, anzeige.Width, anzeige.Height)
-        End Using
+        Dim g As Graphics = Graphics.FromImage(anzeige)
+        g.InterpolationMode = InterpolationMode.HighQualityBicubic
+        g.DrawImage(bmp, 0, 0, anzeige.Width, anzeige.Height)
+        g.Dispose()
         pb.Image = anzeige
     End Sub
 

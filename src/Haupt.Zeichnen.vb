@@ -26,9 +26,10 @@ Partial Public Module Haupt
         br.Dispose()
         ' A pen of width 0 would still draw one pixel.
         If D2a(IT).Randbreite > 0 Then
-            Using pen As New Pen(D2a(IT).Randfarbe, D2a(IT).Randbreite * faktor) With {.LineJoin = LineJoin.Round}
-                GR2.DrawPath(pen, Rand)
-            End Using
+            Dim pen As New Pen(D2a(IT).Randfarbe, D2a(IT).Randbreite * faktor)
+            pen.LineJoin = LineJoin.Round
+            GR2.DrawPath(pen, Rand)
+            pen.Dispose()
         End If
         ' Frame art exists only for the variants 1..6; GetObject gives Nothing for the others.
         Dim art As Bitmap = CType(My.Resources.ResourceManager.GetObject(key, My.Resources.Culture), Bitmap)
@@ -53,11 +54,11 @@ Partial Public Module Haupt
             Case 7 : p.AddPolygon(Punkte(RF, 0.5, 0, 1, 0.5, 0.5, 1, 0, 0.5))                      ' Raute
             Case 8 : Ecken(p, RF, 0.5F * m, False)                                                 ' Kapsel
             Case 9, 10                                                                             ' Siegel, Wolke
-                Dim n As Integer = If(v = 9, 48, 240)
+                Dim n As Integer = CInt(IIf(v = 9, 48, 240))
                 Dim pts(n - 1) As PointF
                 For k As Integer = 0 To n - 1
                     Dim t As Double = 2 * Math.PI * k / n
-                    Dim r As Double = If(v = 9, If(k Mod 2 = 0, 1, 0.86), 0.86 + 0.14 * Math.Abs(Math.Sin(7 * t)))
+                    Dim r As Double = CDbl(IIf(v = 9, IIf(k Mod 2 = 0, 1, 0.86), 0.86 + 0.14 * Math.Abs(Math.Sin(7 * t))))
                     pts(k) = New PointF(CSng(cx + RF.Width / 2 * r * Math.Cos(t)), CSng(cy + RF.Height / 2 * r * Math.Sin(t)))
                 Next
                 p.AddPolygon(pts)
@@ -119,7 +120,7 @@ Partial Public Module Haupt
         stapel.Push((h \ 2) * w + w \ 2)
         While stapel.Count > 0
             Dim i As Integer = stapel.Pop()
-            If innen(i) OrElse ((px(i) >> 24) And &HFF) >= 128 Then Continue While
+            If innen(i) Or ((px(i) >> 24) And &HFF) >= 128 Then Continue While
             innen(i) = True
             If i Mod w > 0 Then stapel.Push(i - 1)
             If i Mod w < w - 1 Then stapel.Push(i + 1)
@@ -141,8 +142,17 @@ Partial Public Module Haupt
                     sp += 1
                 End If
             End While
-            If runs.Count = offen.Count AndAlso runs.Select(Function(r, k) r.X = offen(k).X AndAlso r.Width = offen(k).Width).All(Function(b) b) AndAlso runs.Count > 0 Then
-                offen = offen.Select(Function(r) New Rectangle(r.X, r.Y, r.Width, r.Height + 1)).ToList()
+            Dim gleich As Boolean = False
+            If runs.Count = offen.Count AndAlso runs.Count > 0 Then
+                gleich = True
+                For k As Integer = 0 To runs.Count - 1
+                    If runs(k).X <> offen(k).X Or runs(k).Width <> offen(k).Width Then gleich = False
+                Next
+            End If
+            If gleich Then
+                For k As Integer = 0 To offen.Count - 1
+                    offen(k) = New Rectangle(offen(k).X, offen(k).Y, offen(k).Width, offen(k).Height + 1)
+                Next
             Else
                 For Each r As Rectangle In offen : pfad.AddRectangle(r) : Next
                 offen = runs
@@ -209,7 +219,7 @@ Partial Public Module Haupt
         Dim L As Single = b                               ' length of the tail beyond the body
         Dim dx As Double = Math.Sin(SBa(IT).Arrange * Math.PI / 6), dy As Double = -Math.Cos(SBa(IT).Arrange * Math.PI / 6)
         Dim pfad As New GraphicsPath
-        If v = 5 OrElse v = 6 Then
+        If v = 5 Or v = 6 Then
             pfad.AddPath(form, False)
             For i As Integer = 1 To 3
                 Dim r As Single = b * (0.24F - 0.06F * i), d As Single = L * (0.35F * i - 0.1F)
@@ -230,11 +240,19 @@ Partial Public Module Haupt
             Next
         Next
         Dim ziel As Double = Math.Atan2(dy, dx)
-        Dim mitte As Integer = Enumerable.Range(0, pts.Count).OrderBy(Function(k) Math.Abs(Math.IEEERemainder(Math.Atan2((pts(k).Y - cy) / b, (pts(k).X - cx) / a) - ziel, 2 * Math.PI))).First()
-        Dim nah As Func(Of Integer, Boolean) = Function(k) Math.Sqrt((pts((k + pts.Count) Mod pts.Count).X - pts(mitte).X) ^ 2 + (pts((k + pts.Count) Mod pts.Count).Y - pts(mitte).Y) ^ 2) < 0.35 * b
+        Dim mitte As Integer = 0
+        Dim kleinst As Double = Winkelabstand(pts(0), cx, cy, a, b, ziel)
+        For k As Integer = 1 To pts.Count - 1
+            Dim abstand As Double = Winkelabstand(pts(k), cx, cy, a, b, ziel)
+            ' CompareTo puts NaN (a body without width or height) first.
+            If abstand.CompareTo(kleinst) < 0 Then
+                mitte = k
+                kleinst = abstand
+            End If
+        Next
         Dim vor As Integer = mitte, nach As Integer = mitte
-        While nah(vor - 1) : vor -= 1 : End While
-        While nah(nach + 1) : nach += 1 : End While
+        While Nah(pts, vor - 1, mitte, 0.35 * b) : vor -= 1 : End While
+        While Nah(pts, nach + 1, mitte, 0.35 * b) : nach += 1 : End While
         Dim umriss As New List(Of PointF)
         For k As Integer = nach + 1 To vor - 1 + pts.Count
             umriss.Add(pts(k Mod pts.Count))
@@ -242,6 +260,17 @@ Partial Public Module Haupt
         umriss.Add(New PointF(CSng(pts(mitte).X + L * dx), CSng(pts(mitte).Y + L * dy)))
         pfad.AddPolygon(umriss.ToArray())
         Return pfad
+    End Function
+
+    ''' <summary>How far the direction of p, seen from cx, cy on the ellipse of half axes a, b, lies from the angle ziel.</summary>
+    Private Function Winkelabstand(ByVal p As PointF, ByVal cx As Single, ByVal cy As Single, ByVal a As Single, ByVal b As Single, ByVal ziel As Double) As Double
+        Return Math.Abs(Math.IEEERemainder(Math.Atan2((p.Y - cy) / b, (p.X - cx) / a) - ziel, 2 * Math.PI))
+    End Function
+
+    ''' <summary>Whether point k of pts (counted round the outline) is closer to point mitte than grenze.</summary>
+    Private Function Nah(ByVal pts As List(Of PointF), ByVal k As Integer, ByVal mitte As Integer, ByVal grenze As Double) As Boolean
+        Dim p As PointF = pts((k + pts.Count) Mod pts.Count)
+        Return Math.Sqrt((p.X - pts(mitte).X) ^ 2 + (p.Y - pts(mitte).Y) ^ 2) < grenze
     End Function
 
     ''' <summary>
@@ -258,12 +287,14 @@ Partial Public Module Haupt
         Dim k As Single = (100 + kontrast) / 100, t As Single = hell / 100 + 0.5F * (1 - k)
         Dim cm As New ColorMatrix(New Single()() {New Single() {k, 0, 0, 0, 0}, New Single() {0, k, 0, 0, 0}, New Single() {0, 0, k, 0, 0}, New Single() {0, 0, 0, 1, 0}, New Single() {t, t, t, 0, 1}})
         Dim muster As New Bitmap(w, h, PixelFormat.Format32bppArgb)
-        Using ia As New ImageAttributes, g As Graphics = Graphics.FromImage(muster)
-            ia.SetColorMatrix(cm)
-            ia.SetWrapMode(WrapMode.TileFlipXY)     ' no faded tile edges
-            g.InterpolationMode = InterpolationMode.HighQualityBicubic
-            g.DrawImage(quelle, New Rectangle(0, 0, w, h), 0, 0, quelle.Width, quelle.Height, GraphicsUnit.Pixel, ia)
-        End Using
+        Dim ia As New ImageAttributes
+        Dim g As Graphics = Graphics.FromImage(muster)
+        ia.SetColorMatrix(cm)
+        ia.SetWrapMode(WrapMode.TileFlipXY)     ' no faded tile edges
+        g.InterpolationMode = InterpolationMode.HighQualityBicubic
+        g.DrawImage(quelle, New Rectangle(0, 0, w, h), 0, 0, quelle.Width, quelle.Height, GraphicsUnit.Pixel, ia)
+        g.Dispose()
+        ia.Dispose()
         quelle.Dispose()
         Return muster
     End Function
@@ -286,15 +317,18 @@ Partial Public Module Haupt
         If BArr(0) Is Nothing Then Exit Sub
         Try
             Dim w As Integer = Math.Max(1, Rahmen.Bild.ClientSize.Width), h As Integer = Math.Max(1, Rahmen.Bild.ClientSize.Height)
-            If BKleinQuelle IsNot BArr(0) OrElse BKlein.Width <> w OrElse BKlein.Height <> h Then
+            ' BKlein is looked at only when it was made from BArr(0).
+            Dim skalieren As Boolean = True
+            If BKleinQuelle Is BArr(0) Then skalieren = BKlein.Width <> w Or BKlein.Height <> h
+            If skalieren Then
                 If BKlein IsNot Nothing Then BKlein.Dispose()
                 BKlein = Skaliert(BArr(0), w, h)
                 BKleinQuelle = BArr(0)
             End If
             Dim neu As New Bitmap(BKlein)
-            Using g As Graphics = Graphics.FromImage(neu)
-                AlleElemente(g, w, h, Math.Max(ITe, nr))
-            End Using
+            Dim g As Graphics = Graphics.FromImage(neu)
+            AlleElemente(g, w, h, Math.Max(ITe, nr))
+            g.Dispose()
             Rahmen.Bild.Image = neu
             If BAnzeige IsNot Nothing Then BAnzeige.Dispose()
             BAnzeige = neu
@@ -312,9 +346,9 @@ Partial Public Module Haupt
             If deutsch Then WriteProt("Vorschau " & w & " x " & h & " Pixel, " & ITe & " Element(e)", 1, "B") Else WriteProt("Preview " & w & " x " & h & " pixels, " & ITe & " element(s)", 1, "B")
             Dim alt As Bitmap = BOut
             BOut = Skaliert(BArr(0), w, h)
-            Using g As Graphics = Graphics.FromImage(BOut)
-                AlleElemente(g, w, h, ITe)
-            End Using
+            Dim g As Graphics = Graphics.FromImage(BOut)
+            AlleElemente(g, w, h, ITe)
+            g.Dispose()
             Vorschau.Bild.Image = BOut
             If alt IsNot Nothing Then alt.Dispose()
             Vorschau.Show()
@@ -328,11 +362,11 @@ Partial Public Module Haupt
     ''' <summary>A 32-bit copy of bmp in w x h pixels.</summary>
     Private Function Skaliert(ByVal bmp As Bitmap, ByVal w As Integer, ByVal h As Integer) As Bitmap
         Dim neu As New Bitmap(w, h, PixelFormat.Format32bppArgb)
-        Using g As Graphics = Graphics.FromImage(neu)
-            g.InterpolationMode = InterpolationMode.HighQualityBicubic
-            g.PixelOffsetMode = PixelOffsetMode.HighQuality
-            g.DrawImage(bmp, New Rectangle(0, 0, w, h))
-        End Using
+        Dim g As Graphics = Graphics.FromImage(neu)
+        g.InterpolationMode = InterpolationMode.HighQualityBicubic
+        g.PixelOffsetMode = PixelOffsetMode.HighQuality
+        g.DrawImage(bmp, New Rectangle(0, 0, w, h))
+        g.Dispose()
         Return neu
     End Function
 
@@ -398,7 +432,7 @@ Partial Public Module Haupt
         End Select
 
         ' Place of the centre, from the extent of the turned element.
-        Dim wk As Double = If(demo, 0, tp.Winkel) * Math.PI / 180
+        Dim wk As Double = CInt(IIf(demo, 0, tp.Winkel)) * Math.PI / 180
         Dim ew As Single = CSng(Math.Abs(umfang.Width * Math.Cos(wk)) + Math.Abs(umfang.Height * Math.Sin(wk)))
         Dim eh As Single = CSng(Math.Abs(umfang.Width * Math.Sin(wk)) + Math.Abs(umfang.Height * Math.Cos(wk)))
         Dim cx As Single = ew / 2 + tp.Textpos.X / 100.0F * (W - ew), cy As Single = eh / 2 + tp.Textpos.Y / 100.0F * (H - eh)
@@ -413,10 +447,10 @@ Partial Public Module Haupt
             g.FillRectangle(br, band)
             br.Dispose()
             If UTa(IT).Randbreite > 0 Then
-                Using pen As New Pen(UTa(IT).Randfarbe, UTa(IT).Randbreite * s)
-                    Dim ly As Single = If(UTa(IT).Variante = 1, band.Top - pen.Width / 2, band.Bottom + pen.Width / 2)
-                    g.DrawLine(pen, 0, ly, W, ly)
-                End Using
+                Dim pen As New Pen(UTa(IT).Randfarbe, UTa(IT).Randbreite * s)
+                Dim ly As Single = CSng(IIf(UTa(IT).Variante = 1, band.Top - pen.Width / 2, band.Bottom + pen.Width / 2))
+                g.DrawLine(pen, 0, ly, W, ly)
+                pen.Dispose()
             End If
         End If
         g.TranslateTransform(cx, cy)
@@ -430,42 +464,49 @@ Partial Public Module Haupt
         Select Case tp.Variante
             Case 1, 3
                 ' Kontur: one ring of width 2e in the effect's alpha; Leuchten: 8 rings up to 2e whose alphas add up to it.
-                Dim n As Integer = If(tp.Variante = 1, 1, 8)
+                Dim n As Integer = CInt(IIf(tp.Variante = 1, 1, 8))
                 Dim a1 As Integer = CInt(255 * (1 - (1 - tp.Transparenz / 255.0) ^ (1.0 / n)))
                 ' Width 0 would still draw one pixel.
-                For i As Integer = If(e > 0, n, 0) To 1 Step -1
-                    Using pen As New Pen(Color.FromArgb(a1, tp.Effektfarbe), 2 * e * i / n) With {.LineJoin = LineJoin.Round}
-                        g.DrawPath(pen, text)
-                    End Using
+                For i As Integer = CInt(IIf(e > 0, n, 0)) To 1 Step -1
+                    Dim pen As New Pen(Color.FromArgb(a1, tp.Effektfarbe), 2 * e * i / n)
+                    pen.LineJoin = LineJoin.Round
+                    g.DrawPath(pen, text)
+                    pen.Dispose()
                 Next
             Case 2                                                  ' Schatten
-                Using schatten As GraphicsPath = CType(text.Clone(), GraphicsPath), m As New Matrix(), br As New SolidBrush(Color.FromArgb(tp.Transparenz, tp.Effektfarbe))
-                    m.Translate(e, e)
-                    schatten.Transform(m)
-                    g.FillPath(br, schatten)
-                End Using
+                Dim schatten As GraphicsPath = CType(text.Clone(), GraphicsPath)
+                Dim m As New Matrix()
+                Dim br As New SolidBrush(Color.FromArgb(tp.Transparenz, tp.Effektfarbe))
+                m.Translate(e, e)
+                schatten.Transform(m)
+                g.FillPath(br, schatten)
+                br.Dispose()
+                m.Dispose()
+                schatten.Dispose()
             Case 4
                 Kontur2D(Nothing, g, Nothing, g, RF, New Rectangle(0, 0, W, H), s, "R" & Format(D2a(IT).Variante, "00") & 3, "V")
             Case 5
                 ' Frame art scaled to RFg (in its KFarbe colour), the fill in its inner area, the hue-turned art over it.
                 Dim art As Bitmap = CType(My.Resources.ResourceManager.GetObject("T" & Format(D3a(IT).Variante, "00") & 3, My.Resources.Culture), Bitmap)
                 Dim rahmen3 As New Bitmap(RFg.Width, RFg.Height, PixelFormat.Format32bppArgb)
-                Using ia As New ImageAttributes, g3 As Graphics = Graphics.FromImage(rahmen3)
-                    If D3a(IT).KFarbe Then
-                        Dim c As Color = KFarben(D3a(IT).Variante - 1)
-                        ia.SetColorMatrix(New ColorMatrix(New Single()() {New Single() {0, 0, 0, 0, 0}, New Single() {0, 0, 0, 0, 0}, New Single() {0, 0, 0, 0, 0}, New Single() {0, 0, 0, 1, 0}, New Single() {c.R / 255.0F, c.G / 255.0F, c.B / 255.0F, 0, 1}}))
-                    End If
-                    g3.InterpolationMode = InterpolationMode.HighQualityBicubic
-                    g3.DrawImage(art, New Rectangle(0, 0, RFg.Width, RFg.Height), 0, 0, art.Width, art.Height, GraphicsUnit.Pixel, ia)
-                End Using
+                Dim ia As New ImageAttributes
+                Dim g3 As Graphics = Graphics.FromImage(rahmen3)
+                If D3a(IT).KFarbe Then
+                    Dim c As Color = KFarben(D3a(IT).Variante - 1)
+                    ia.SetColorMatrix(New ColorMatrix(New Single()() {New Single() {0, 0, 0, 0, 0}, New Single() {0, 0, 0, 0, 0}, New Single() {0, 0, 0, 0, 0}, New Single() {0, 0, 0, 1, 0}, New Single() {c.R / 255.0F, c.G / 255.0F, c.B / 255.0F, 0, 1}}))
+                End If
+                g3.InterpolationMode = InterpolationMode.HighQualityBicubic
+                g3.DrawImage(art, New Rectangle(0, 0, RFg.Width, RFg.Height), 0, 0, art.Width, art.Height, GraphicsUnit.Pixel, ia)
+                g3.Dispose()
+                ia.Dispose()
                 art.Dispose()
                 Dim br As Brush
                 If D3a(IT).HFarbe Then br = New SolidBrush(Color.FromArgb(D3a(IT).Transparenz, D3a(IT).Füllfarbe)) Else br = Musterpinsel(D3a(IT).Muster, W)
                 g.FillPath(br, ErzeugePfad3D(rahmen3, RFg.X, RFg.Y))
                 br.Dispose()
-                Using farbig As Bitmap = SetHue(rahmen3, D3a(IT).Farbton)
-                    g.DrawImage(farbig, RFg)
-                End Using
+                Dim farbig As Bitmap = SetHue(rahmen3, D3a(IT).Farbton)
+                g.DrawImage(farbig, RFg)
+                farbig.Dispose()
                 rahmen3.Dispose()
             Case 6
                 Dim br As Brush
@@ -474,14 +515,14 @@ Partial Public Module Haupt
                 br.Dispose()
                 ' Border width in thousandths of the bubble's width, as in ZeigeDemo_SB.
                 If SBa(IT).Randbreite > 0 Then
-                    Using pen As New Pen(SBa(IT).Randfarbe, 0.001F * RFg.Width * SBa(IT).Randbreite)
-                        g.DrawPath(pen, blase)
-                    End Using
+                    Dim pen As New Pen(SBa(IT).Randfarbe, 0.001F * RFg.Width * SBa(IT).Randbreite)
+                    g.DrawPath(pen, blase)
+                    pen.Dispose()
                 End If
         End Select
-        Using br As New SolidBrush(tp.Textfarbe)
-            g.FillPath(br, text)
-        End Using
+        Dim textpinsel As New SolidBrush(tp.Textfarbe)
+        g.FillPath(textpinsel, text)
+        textpinsel.Dispose()
         g.Restore(zustand)
     End Sub
 

@@ -64,22 +64,31 @@ Public Class ImportBildExp
             Bilder.Controls(0).Dispose()
         Loop
         Dim dateien As FileInfo() = New DirectoryInfo(VB.treepath).GetFiles("*.jpg")
-        Array.Sort(dateien, Function(a, b) String.Compare(a.Name, b.Name))
+        Dim namen(dateien.Length - 1) As String
+        For i As Integer = 0 To dateien.Length - 1
+            namen(i) = dateien(i).Name
+        Next
+        Array.Sort(namen, dateien)
         Dim start As Integer = 1
         If VB.NodeTag = "F" Then start = VB.SubNodeStart
 
-        For Each fi As FileInfo In dateien.Skip(start - 1).Take(VB.SubNodeSize)
+        For i As Integer = start - 1 To Math.Min(start - 1 + VB.SubNodeSize, dateien.Length) - 1
+            Dim fi As FileInfo = dateien(i)
             Dim z As New Zelle()
             z.LB.Text = fi.Name
             z.PB.SizeMode = PictureBoxSizeMode.Zoom
+            Dim fs As FileStream = Nothing
+            Dim img As Image = Nothing
             Try
-                Using fs As New FileStream(fi.FullName, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(fs)
-                    Dim f As Single = Math.Min(WPic / img.Width, HPic / img.Height)
-                    z.PB.Image = New Bitmap(img, CInt(img.Width * f), CInt(img.Height * f))
-                End Using
+                fs = New FileStream(fi.FullName, FileMode.Open, FileAccess.Read)
+                img = Image.FromStream(fs)
+                Dim f As Single = Math.Min(WPic / img.Width, HPic / img.Height)
+                z.PB.Image = New Bitmap(img, CInt(img.Width * f), CInt(img.Height * f))
             Catch
                 z.PB.Image = My.Resources.ThumbErr
             End Try
+            If img IsNot Nothing Then img.Dispose()
+            If fs IsNot Nothing Then fs.Dispose()
             AddHandler z.PB.Click, AddressOf Zelle_Click
             AddHandler z.LB.Click, AddressOf Zelle_Click
             Bilder.Controls.Add(z)

@@ -19,33 +19,25 @@ Namespace PictureBoxPlus
         Public Property ytextw As Single
         Public Property ZeigeText As Boolean
 
-        <System.ComponentModel.Browsable(True)>
-        Public Overrides Property Text As String
-            Get
-                Return MyBase.Text
-            End Get
-            Set(value As String)
-                MyBase.Text = value
-                Invalidate()
-            End Set
-        End Property
-
         Protected Overrides Sub OnPaint(ByVal pe As PaintEventArgs)
             MyBase.OnPaint(pe)
-            If Not ZeigeText OrElse cfont Is Nothing OrElse String.IsNullOrEmpty(Text) Then Exit Sub
+            If Not ZeigeText Or cfont Is Nothing Or String.IsNullOrEmpty(Text) Then Exit Sub
             Dim g As Graphics = pe.Graphics
             g.SmoothingMode = SmoothingMode.AntiAlias
-            Dim fmt As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
+            Dim fmt As New StringFormat
+            fmt.Alignment = StringAlignment.Center
+            fmt.LineAlignment = StringAlignment.Center
             Dim box As New RectangleF(xtext, ytext, Math.Max(xtextw, 1), Math.Max(ytextw, 1))
-            Using pfad As New GraphicsPath()
-                pfad.AddString(Text, cfont.FontFamily, CInt(cfont.Style), g.DpiY * cfont.SizeInPoints / 72, box, fmt)
-                Using stift As New Pen(kcolor, 3) With {.LineJoin = LineJoin.Round}
-                    g.DrawPath(stift, pfad)
-                End Using
-                Using pinsel As New SolidBrush(tcolor)
-                    g.FillPath(pinsel, pfad)
-                End Using
-            End Using
+            Dim pfad As New GraphicsPath()
+            pfad.AddString(Text, cfont.FontFamily, CInt(cfont.Style), g.DpiY * cfont.SizeInPoints / 72, box, fmt)
+            Dim stift As New Pen(kcolor, 3)
+            stift.LineJoin = LineJoin.Round
+            g.DrawPath(stift, pfad)
+            stift.Dispose()
+            Dim pinsel As New SolidBrush(tcolor)
+            g.FillPath(pinsel, pfad)
+            pinsel.Dispose()
+            pfad.Dispose()
         End Sub
 
     End Class

@@ -26,7 +26,9 @@ Public Class Schriftarten
         SpracheAnpassen()
         Dim meine As String() = MyFonts.Split(";"c)
         Liste.Items.Clear()
-        For Each name As String In Schriften.OrderBy(Function(n) n)
+        Dim namen As New List(Of String)(Schriften)
+        namen.Sort()
+        For Each name As String In namen
             Liste.Items.Add(name, Array.IndexOf(meine, name) >= 0)
         Next
         NurMeine.Checked = UseMyFonts
@@ -47,7 +49,11 @@ Public Class Schriftarten
     End Sub
 
     Private Sub Ok_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Ok.Click
-        MyFonts = String.Join(";", Liste.CheckedItems.Cast(Of String)())
+        Dim meine As New List(Of String)
+        For Each name As String In Liste.CheckedItems
+            meine.Add(name)
+        Next
+        MyFonts = String.Join(";", meine.ToArray())
         UseMyFonts = NurMeine.Checked
         WriteProt("MyFonts=" & MyFonts)
         WriteProt("UseMyFonts=" & IIf(UseMyFonts, "J", "N"))

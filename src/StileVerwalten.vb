@@ -84,7 +84,13 @@ Public Class StileVerwalten
         Dim name As String = StilName.Text.Trim().Replace(";", ",")
         If name = "" Then Exit Sub
         Dim zeile As String = StilZeile(name, IT)
-        Dim i As Integer = Stile.FindIndex(Function(z) Token(z, 1, ";") = name)
+        Dim i As Integer = -1
+        For k As Integer = 0 To Stile.Count - 1
+            If Token(Stile(k), 1, ";") = name Then
+                i = k
+                Exit For
+            End If
+        Next
         If i >= 0 Then
             Stile(i) = zeile
         Else
