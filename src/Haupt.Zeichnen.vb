@@ -244,8 +244,7 @@ Partial Public Module Haupt
         Dim kleinst As Double = Winkelabstand(pts(0), cx, cy, a, b, ziel)
         For k As Integer = 1 To pts.Count - 1
             Dim abstand As Double = Winkelabstand(pts(k), cx, cy, a, b, ziel)
-            ' CompareTo puts NaN (a body without width or height) first.
-            If abstand.CompareTo(kleinst) < 0 Then
+            If abstand < kleinst Then
                 mitte = k
                 kleinst = abstand
             End If
