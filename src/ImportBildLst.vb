@@ -23,7 +23,9 @@ Public Class ImportBildLst
 
     ''' <summary>Default place and size, also as RectWahlLst ("left;top;width;height").</summary>
     Public Sub IniImportBildLst()
-        SetBounds(3 * RANDABSTAND, 3 * RANDABSTAND, 640, 330)
+        Location = New Point(3 * RANDABSTAND, 3 * RANDABSTAND)
+        ' As large as the folder tree and file list of the Dateiliste, with Ok below.
+        ClientSize = New Size(DL.SplitContainer1.Right, DL.SplitContainer1.Bottom + Ok.Height)
         RectWahlLst = Rechteck(Me)
     End Sub
 
