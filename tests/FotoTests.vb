@@ -62,7 +62,7 @@ Public Class FotoTests
     End Sub
 
     <Fact>
-    Public Sub Laenge_und_Pixel_werden_in_beide_Richtungen_umgerechnet()
+    Public Sub Laenge_und_Pixel_werden_umgerechnet_und_jede_Aenderung_verlangt_eine_neue_Vorschau()
         Dim f As Rahmen = Hauptfenster
         Foto("Laenge", "f.jpg", 600, 400)
         FotoWählen("Laenge", "f.jpg")
@@ -85,17 +85,9 @@ Public Class FotoTests
         f.DPI.Value = 150
         Assert.Equal(Format(5.08, "0.00"), f.LgLangNeu.Text)
         Assert.Equal("300", f.PxLangNeu.Text)
-    End Sub
 
-    <Fact>
-    Public Sub Neuer_Zuschnitt_oder_neue_Groesse_verlangt_eine_neue_Vorschau()
-        Dim f As Rahmen = Hauptfenster
-        Foto("NeueVorschau", "f.jpg", 1500, 1000)
-        FotoWählen("NeueVorschau", "f.jpg")
-        f.LANG.Value = 15
-        f.KURZ.Value = 10
-        f.DPI.Value = 300
-        Dim änderungen As Action() = {Sub() f.LANG.Value = 18, Sub() f.DPI.Value = 150}
+        ' A new crop or size needs a new preview before the output.
+        Dim änderungen As Action() = {Sub() f.LANG.Value = 18, Sub() f.DPI.Value = 300}
         For Each änderung As Action In änderungen
             Assert.Empty(Meldungen(Sub() f.Vorschau_B.PerformClick()))
             Assert.True(f.Ausgeben_B.Enabled)
@@ -104,10 +96,10 @@ Public Class FotoTests
             Assert.False(f.m_Ausgeben.Enabled)
             Assert.False(f.WeitererText_B.Enabled)
         Next
-        ' The new values start from the new crop (18 x 13 of 1500 x 1000 is 1385 x 1000).
+        ' The new values start from the new crop (18 x 13 of 600 x 400 is 554 x 400).
         f.KURZ.Value = 13
-        Assert.Equal(New Size(1385, 1000), ZUSCHNITT.Size)
-        Assert.Equal({"1385", "1385", "1000"}, {f.PxLangAlt.Text, f.PxLangNeu.Text, f.PxKurzNeu.Text})
+        Assert.Equal(New Size(554, 400), ZUSCHNITT.Size)
+        Assert.Equal({"554", "554", "400"}, {f.PxLangAlt.Text, f.PxLangNeu.Text, f.PxKurzNeu.Text})
         Assert.Equal(1.0F, f.PixelAnpassung())
     End Sub
 
