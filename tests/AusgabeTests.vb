@@ -12,6 +12,7 @@ Public Class AusgabeTests
         Return n
     End Function
 
+    ' J7, J8, J9, J10
     <Fact>
     Public Sub Ausgabe_schreibt_JPEG_mit_neuer_Groesse_DPI_beiden_Texten_und_Korrekturdatei()
         Dim f As Rahmen = Hauptfenster
@@ -62,6 +63,7 @@ Public Class AusgabeTests
         Assert.Equal("Zweiter", TPa(2).Bildtext)
     End Sub
 
+    ' J10
     <Fact>
     Public Sub Korrekturdatei_bringt_zwei_Elemente_jeder_Rahmenart_zurueck()
         Dim f As Rahmen = Hauptfenster
@@ -109,6 +111,7 @@ Public Class AusgabeTests
         Next
     End Sub
 
+    ' J9
     <Fact>
     Public Sub Ausgabedialog_prueft_Name_Dateityp_und_Schreibrecht()
         Dim f As Rahmen = Hauptfenster
@@ -148,6 +151,7 @@ Public Class AusgabeTests
         Assert.Empty(Directory.GetFiles(Heim, "Urlaub*", SearchOption.AllDirectories))
     End Sub
 
+    ' J8
     <Fact>
     Public Sub Korrektur_des_ersten_von_zwei_Elementen_aendert_nur_dieses()
         Dim f As Rahmen = Hauptfenster

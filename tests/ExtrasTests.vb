@@ -19,6 +19,7 @@ Public Class ExtrasTests
         Return File.ReadAllLines(UserAppDataStile)
     End Function
 
+    ' J11
     <Fact>
     Public Sub Stil_speichern_auf_anderes_Element_anwenden_und_loeschen()
         Dim f As Rahmen = Hauptfenster
@@ -66,6 +67,7 @@ Public Class ExtrasTests
         Assert.DoesNotContain(Stile, Function(z) z.StartsWith("Mein Stil;"))
     End Sub
 
+    ' J12
     <Fact>
     Public Sub Nur_meine_Schriften_werden_aufgelistet()
         Dim f As Rahmen = Hauptfenster
@@ -92,6 +94,7 @@ Public Class ExtrasTests
         End Try
     End Sub
 
+    ' J15
     <Fact>
     Public Sub Parameter_zuruecksetzen_stellt_Standard_her_und_behaelt_den_Text()
         Dim f As Rahmen = Hauptfenster
@@ -116,6 +119,7 @@ Public Class ExtrasTests
         Assert.Equal(50D, f.Transparenz.Value)
     End Sub
 
+    ' J19
     <Fact>
     Public Sub Lizenznummer_wird_abgelehnt_und_Stufe_bleibt()
         Dim f As Rahmen = Hauptfenster
@@ -142,6 +146,7 @@ Public Class ExtrasTests
         Assert.True(f.Enabled)
     End Sub
 
+    ' J13
     <Fact>
     Public Sub Fuellmuster_anpassen_und_neues_Muster_setzt_es_zurueck()
         Dim f As Rahmen = Hauptfenster
@@ -166,6 +171,7 @@ Public Class ExtrasTests
         Next
     End Sub
 
+    ' J15
     <Fact>
     Public Sub Fensterlayout_und_Stile_zuruecksetzen()
         Dim f As Rahmen = Hauptfenster

@@ -16,6 +16,7 @@ Public Class FensterTests
         Assert.False(Global.FotoBeschriften.My.MyProject.Forms.Demo.Visible)
     End Sub
 
+    ' J12
     <Fact>
     Public Sub Schriftenbild_in_beiden_Sprachen_schliesst_mit_einer_Taste()
         Dim f As Rahmen = Hauptfenster
@@ -28,6 +29,7 @@ Public Class FensterTests
         End Try
     End Sub
 
+    ' J14
     <Fact>
     Public Sub Demo_schliesst_mit_einem_Klick()
         Dim f As Rahmen = Hauptfenster
@@ -35,6 +37,7 @@ Public Class FensterTests
         Vollbild(Sub() f.m_Demo.PerformClick(), Sub(w) Auslösen(w, "OnKeyDown", New KeyEventArgs(Keys.Next)))
     End Sub
 
+    ' J16
     <Fact>
     Public Sub Protokoll_folgt_dem_Menue_und_seinem_Schliessfeld()
         Dim f As Rahmen = Hauptfenster
@@ -58,6 +61,7 @@ Public Class FensterTests
         Assert.Equal("J", ProtShow)
     End Sub
 
+    ' J18
     <Fact>
     Public Sub Hilfe_Info_Systeminfo_und_die_Adresse()
         Dim f As Rahmen = Hauptfenster
@@ -97,6 +101,7 @@ Public Class FensterTests
         Assert.True(f.Visible)
     End Sub
 
+    ' J20
     <Fact>
     Public Sub Gluehlampen_zeigen_ihren_ganzen_Tipp_und_Tasten_schalten_die_Schritte()
         Dim f As Rahmen = Hauptfenster

@@ -3,6 +3,7 @@ Imports System.Reflection
 <Collection("Programm")>
 Public Class FotoTests
 
+    ' J2, J3
     <Fact>
     Public Sub Foto_aus_Liste_und_Explorer_zeigt_Zuschnitt_und_Groesse()
         Dim f As Rahmen = Hauptfenster
@@ -40,6 +41,7 @@ Public Class FotoTests
         Assert.Equal(10 / 15, f.Bild.Image.Width / f.Bild.Image.Height, 2)
     End Sub
 
+    ' J4
     <Fact>
     Public Sub Zuschnitt_15_zu_10_quer_und_hoch_nach_Schnittposition()
         Dim f As Rahmen = Hauptfenster
@@ -61,6 +63,7 @@ Public Class FotoTests
         Next
     End Sub
 
+    ' J4
     <Fact>
     Public Sub Laenge_und_Pixel_werden_umgerechnet_und_jede_Aenderung_verlangt_eine_neue_Vorschau()
         Dim f As Rahmen = Hauptfenster
@@ -103,6 +106,7 @@ Public Class FotoTests
         Assert.Equal(1.0F, f.PixelAnpassung())
     End Sub
 
+    ' J2
     <Fact>
     Public Sub Unlesbare_Datei_wird_gemeldet()
         Dim f As Rahmen = Hauptfenster

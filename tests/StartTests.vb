@@ -3,6 +3,7 @@ Imports Microsoft.Win32
 <Collection("Programm")>
 Public Class StartTests
 
+    ' J1
     <Fact>
     Public Sub Start_auf_leerer_Registry_legt_Schluessel_an_und_zeigt_Demo()
         Dim f As Rahmen = Hauptfenster
@@ -17,6 +18,7 @@ Public Class StartTests
         Assert.Contains("D3_Füllfarbe=255,170,0", log)
     End Sub
 
+    ' J1, J17, J21
     <Fact>
     Public Sub Einstellungen_werden_beim_Start_gezeigt_und_mit_Datei_Beenden_geschrieben()
         Dim f As Rahmen = Hauptfenster
@@ -69,6 +71,7 @@ Public Class StartTests
         Assert.Equal("1 Kontur", f.VarBesch.Text)
     End Sub
 
+    ' J11
     <Fact>
     Public Sub Stildatei_wird_angelegt_wenn_sie_fehlt()
         Hauptfenster.ToString()

@@ -22,6 +22,7 @@ Public Class ZeichnenTests
         Return Not vorher.SequenceEqual(Punkte(box.Image))
     End Function
 
+    ' J5
     <Fact>
     Public Sub Texteffekte_1_bis_3_zeichnen_verschieden_und_folgen_der_Effektbreite()
         Dim f As Rahmen = Hauptfenster
@@ -35,6 +36,7 @@ Public Class ZeichnenTests
         Assert.True(Ändert(f.Bild, Sub() f.BildText.Text = vbLf & "Zwei"))
     End Sub
 
+    ' J6
     <Fact>
     Public Sub Rahmenarten_folgen_ihrer_Box_in_Demo_und_Bild()
         Dim f As Rahmen = Hauptfenster
@@ -49,6 +51,7 @@ Public Class ZeichnenTests
         Next
     End Sub
 
+    ' J5, J6
     <Fact>
     Public Sub Transparenz_in_Prozent_wird_Alpha_und_Drehfelder_laufen_um()
         Dim f As Rahmen = Hauptfenster
@@ -103,6 +106,7 @@ Public Class ZeichnenTests
         End Function
     End Class
 
+    ' J13
     <Fact>
     Public Sub Muster_25_bis_48_sind_1_bis_24_gedreht_in_der_verlangten_Breite()
         Hauptfenster.ToString()
