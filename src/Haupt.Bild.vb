@@ -63,7 +63,7 @@ Partial Public Module Haupt
 
     ''' <summary>
     ''' Fills Gruppe3: pixels and centimetres (at DPI) of the crop's long and short side, and the
-    ''' new values. art "P" (new photo) sets the new values to the old ones; otherwise the value
+    ''' new values. art "P" (new photo or crop) sets the new values to the old ones; otherwise the value
     ''' the user types (LgLangNeu with "Größe ändern", PxLangNeu with "Pixel ändern") stays and
     ''' the other new values follow from it.
     ''' </summary>

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 <Collection("Programm")>
 Public Class FotoTests
 
@@ -34,8 +32,7 @@ Public Class FotoTests
         w.VB.treeuser = True
         w.VB.Splitten()
         Dim z As Zelle = w.Controls.OfType(Of FlowLayoutPanel)().Single().Controls.OfType(Of Zelle)().Single()
-        Dim klick As MethodInfo = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Assert.Empty(Meldungen(Sub() klick.Invoke(z.PB, {EventArgs.Empty})))
+        Assert.Empty(Meldungen(Sub() Auslösen(z.PB, "OnClick", EventArgs.Empty)))
         Assert.Equal("hoch.jpg", BP.Name_Ein)
         Assert.Equal("600 x 400 Pixel", f.Auflösung.Text)
         Assert.Equal(10 / 15, f.Bild.Image.Width / f.Bild.Image.Height, 2)
