@@ -1,5 +1,4 @@
-Imports System.IO
-Imports System.Reflection
+﻿Imports System.IO
 
 Partial Public Module Haupt
 
@@ -118,9 +117,7 @@ Partial Public Module Haupt
 
     ''' <summary>Fills the list with what this program runs on (System.Management is not used: Mono lacks it).</summary>
     Public Sub SysInfo(ByVal liste As ListBox)
-        Dim laufzeit As String = ".NET Framework"
-        Dim mono As Type = Type.GetType("Mono.Runtime")
-        If mono IsNot Nothing Then laufzeit = "Mono " & mono.GetMethod("GetDisplayName", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+        Dim laufzeit As String = CStr(IIf(Type.GetType("Mono.Runtime") Is Nothing, ".NET Framework", "Mono"))
         Dim bs As Screen = Screen.PrimaryScreen
         liste.Items.Clear()
         With liste.Items

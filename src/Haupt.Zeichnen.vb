@@ -1,4 +1,4 @@
-Imports System.Drawing.Drawing2D
+﻿Imports System.Drawing.Drawing2D
 Imports System.Drawing.Imaging
 Imports System.Runtime.InteropServices
 
@@ -462,6 +462,8 @@ Partial Public Module Haupt
         Else
             g.RotateTransform(tp.Winkel)
         End If
+        ' The outline's centre stands there; a bubble's tail moves it off the text's centre.
+        g.TranslateTransform(-(umfang.X + umfang.Width / 2), -(umfang.Y + umfang.Height / 2))
 
         Select Case tp.Variante
             Case 1, 3

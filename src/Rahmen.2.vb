@@ -312,7 +312,7 @@ Partial Public Class Rahmen
             rg = CShort(Haupt.Token(varwert, 2, ","))
             rb = CShort(Haupt.Token(varwert, 3, ","))
             D2.Füllfarbe = Color.FromArgb(ra, rg, rb)
-            WriteProt("D2_Füllfarbe" & varwert)
+            WriteProt("D2_Füllfarbe=" & varwert)
 
             D2.Transparenz = SubKey.GetValue("D2Transparenz", 128)
             WriteProt("D2_Transparenz=" & D2.Transparenz)
@@ -402,7 +402,7 @@ Partial Public Class Rahmen
             rg = CShort(Haupt.Token(varwert, 2, ","))
             rb = CShort(Haupt.Token(varwert, 3, ","))
             UT.Füllfarbe = Color.FromArgb(ra, rg, rb)
-            WriteProt("UT_Füllfarbe" & varwert)
+            WriteProt("UT_Füllfarbe=" & varwert)
 
             UT.Transparenz = SubKey.GetValue("UTTransparenz", 128)
             WriteProt("UT_Transparenz=" & UT.Transparenz)

@@ -120,9 +120,19 @@ Partial Public Class Rahmen
 
     Private Sub LinksAusrichten(ByVal ctrl As Control)
         For Each c As Control In ctrl.Controls
-            If TypeOf c Is NumericUpDown Then CType(c, NumericUpDown).TextAlign = HorizontalAlignment.Left
+            If TypeOf c Is NumericUpDown Then
+                CType(c, NumericUpDown).TextAlign = HorizontalAlignment.Left
+                AddHandler c.Leave, AddressOf Zahl_Leave
+            End If
             LinksAusrichten(c)
         Next
+    End Sub
+
+    ''' <summary>Mono's spin box at times neither reads a typed number nor raises ValueChanged; leaving the box takes it.</summary>
+    Private Sub Zahl_Leave(ByVal sender As Object, ByVal e As EventArgs)
+        Dim nud As NumericUpDown = CType(sender, NumericUpDown)
+        Dim d As Decimal
+        If Decimal.TryParse(nud.Text, d) AndAlso d <> nud.Value Then nud.Value = Math.Max(nud.Minimum, Math.Min(nud.Maximum, d))
     End Sub
 
     ''' <summary>Every control below ctrl reports its mouse button; a click outside the font list closes it.</summary>

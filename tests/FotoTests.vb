@@ -1,3 +1,5 @@
+Imports System.Reflection
+
 <Collection("Programm")>
 Public Class FotoTests
 
@@ -57,6 +59,12 @@ Public Class FotoTests
             Dim ecke As Color = BArr(0).GetPixel(5, 5)
             Assert.InRange(CInt(If(quer, ecke.R, ecke.B)), 255 * 205 \ 800 - 8, 255 * 205 \ 800 + 8)
             Assert.Equal(ZUSCHNITT.Width / ZUSCHNITT.Height, f.Bild.Image.Width / f.Bild.Image.Height, 2)
+            ' A number typed and left with Tab is taken as with Enter, also when the box has just rewritten
+            ' its own text unchanged (Mono's box then reads no typed text itself).
+            GetType(UpDownBase).GetProperty("ChangingText", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f.SchnittPos, True)
+            f.SchnittPos.Text = "0"
+            Assert.Empty(Meldungen(Sub() Auslösen(f.SchnittPos, "OnLeave", EventArgs.Empty)))
+            Assert.Equal(Point.Empty, ZUSCHNITT.Location)
         Next
     End Sub
 

@@ -13,9 +13,9 @@ Public Class StartTests
         Assert.NotNull(f.PB.Image)
         Dim log As String = Global.FotoBeschriften.My.MyProject.Forms.Protokoll.RTF.Text
         Assert.Contains("Ende Einstellungen", log)
-        ' The 3D block is logged under its own names.
+        ' The 3D block is logged under its own names; each block's fill colour as name=value.
         Assert.Contains("D3_Variante=4", log)
-        Assert.Contains("D3_Füllfarbe=255,170,0", log)
+        Assert.All({"D2", "D3", "SB", "UT"}, Sub(b) Assert.Contains(b & "_Füllfarbe=255,170,0", log))
     End Sub
 
     ' J1, J17, J21

@@ -49,6 +49,23 @@ Public Class ZeichnenTests
             ' The box redraws only the demo; the picture takes the new value at its next redraw.
             Assert.True(Ändert(f.Bild, Sub() TextImBild(IT, "N")))
         Next
+        ' At 0 and 100 % a bubble with its tail up lies inside the picture, tail included, and touches the edge.
+        Variante(6)
+        f.Winkel.Value = 0
+        f.BildText.Text = "Blase"
+        f.VarSB.Value = 2
+        f.ArrangeSB.Value = 2
+        For Each y As Integer In {0, 100}
+            f.PosY.Value = y
+            ' Drawn 100 pixels down on a taller sheet, so that what lies off the picture shows.
+            Dim b As New Bitmap(600, 600)
+            Using g As Graphics = Graphics.FromImage(b)
+                g.TranslateTransform(0, 100)
+                ZeichneElement(g, 600, 400, False)
+            End Using
+            Dim zeilen As Integer() = Punkte(b).Select(Function(p, i) If(p = 0, -1, i \ 600)).Where(Function(z) z >= 0).ToArray()
+            Assert.InRange(If(y = 0, zeilen.Min() - 100, 499 - zeilen.Max()), -1, 1)
+        Next
     End Sub
 
     ' J5, J6
