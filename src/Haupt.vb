@@ -246,10 +246,11 @@ Public Module Haupt
 
     ''' <summary>Stores the window's place under name in the program's registry key and returns it.</summary>
     Public Function RechteckMerken(ByVal f As Form, ByVal name As String) As String
+        Dim r As String = Rechteck(f)
         Dim key As RegistryKey = rkey.CreateSubKey("Software\FotoBeschriften")
-        key.SetValue(name, Rechteck(f))
+        key.SetValue(name, r)
         key.Close()
-        Return Rechteck(f)
+        Return r
     End Function
 
     ''' <summary>A fixed dialog with the client size w x h, not in the task bar, placed by its Load.</summary>

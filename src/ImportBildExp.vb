@@ -20,11 +20,11 @@ Public Class ImportBildExp
         Controls.Add(VB)
     End Sub
 
-    ''' <summary>Default place and size, also as RectWahlExp ("left;top;width;height").</summary>
     Public Sub SpracheAnpassen()
         If deutsch Then Text = "Bild wählen (Explorer)" Else Text = "Choose picture (explorer)"
     End Sub
 
+    ''' <summary>Default place and size, also as RectWahlExp ("left;top;width;height").</summary>
     Public Sub IniImportBildExp()
         SetBounds(3 * RANDABSTAND, 3 * RANDABSTAND, 900, 600)
         RectWahlExp = Rechteck(Me)

@@ -114,7 +114,8 @@ Partial Public Class Rahmen
         Text = MeText
         Width = Math.Min(Width, SCREENWIDTH - 2 * RANDABSTAND)
         Height = Math.Min(Height, SCREENHEIGHT - 2 * RANDABSTAND)
-        ' Mono draws no number in a right-aligned spin box, so there they are left-aligned.
+        ' Mono draws no number in a right-aligned spin box, so there they are left-aligned, and
+        ' at times it ignores a typed one, which leaving the box then takes.
         If Type.GetType("Mono.Runtime") IsNot Nothing Then LinksAusrichten(Me)
     End Sub
 
