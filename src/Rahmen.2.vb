@@ -522,6 +522,7 @@ Partial Public Class Rahmen
             NormalerStart()
 
         Catch ex As System.Exception
+            SubKey.Close()
 
             ' The error text uses whatever language deutsch holds at the moment of failure.
             If deutsch Then

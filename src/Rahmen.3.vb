@@ -25,11 +25,11 @@ Partial Public Class Rahmen
 
             If KorrDatSchreiben Then
                 ' On the C: root the slideshow check is skipped; every other input folder is
-                ' checked.
+                ' checked, and another root has no parent, so it is no show folder.
                 If BP.TreePath_Ein <> "C:\" Then
                     ' Trimming the trailing backslash makes GetParent return the folder above,
                     ' e.g. "D:\Show\pictures\" gives "D:\Show".
-                    Dim d As String = Directory.GetParent(BP.TreePath_Ein.Trim("\"c)).ToString
+                    Dim d As String = Directory.GetParent(BP.TreePath_Ein.Trim("\"c))?.ToString
                     Dim bpfad As String = d & "\pictures"
                     ' The input folder only counts as a show folder when it is the "pictures"
                     ' folder directly inside that parent.

@@ -11,12 +11,13 @@ Partial Public Class Rahmen
 #Region "Einlesen, Foto, Menüs"
 
     Private Sub FOBEinlesen() 'liest einen frühreren Bearbeitungsstand
+        Dim StrReader As System.IO.StreamReader = Nothing
 
         Try
             ' The settings file sits next to the photo, with "_fob.txt" replacing the extension,
             ' e.g. "Bild.jpg" gives "Bild_fob.txt".
             Dim TextFile As String = BP.TreePath_Ein & System.IO.Path.GetFileNameWithoutExtension(BP.Name_Ein) & "_fob.txt" 'Dateinamen
-            Dim StrReader As New System.IO.StreamReader(TextFile) 'Bearbeitungsdatei
+            StrReader = New System.IO.StreamReader(TextFile) 'Bearbeitungsdatei
 
             Dim Line As String = ""     'gelesene Tetzeile 
             Dim Text() As String        'Kompo0nenten
@@ -192,6 +193,7 @@ Partial Public Class Rahmen
         Catch E As Exception        'Datei nicht gefunden
             ' Any failure, including a missing file, ends up here; settings read before the
             ' failure stay in place.
+            If StrReader IsNot Nothing Then StrReader.Close()
             If deutsch Then Kom = "Fehler bei ParameterFromFile" & vbCrLf & E.Message Else Kom = "Error by ParameterFromFile" & vbCrLf & E.Message     'Kopfinfo
             MessageBox.Show(Kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)                    'Meldung
         End Try

@@ -352,7 +352,7 @@ Partial Public Class Rahmen
             GR0.FillRectangle(brush, RF)
             brush.Dispose()
 
-            Dim BM2 As New Bitmap(DWi, DHi, Imaging.PixelFormat.Format32bppArgb)
+            Dim BM2 As Bitmap
             ' ResourceManager.GetObject returns Nothing for an unknown name. The pixel access
             ' below then fails, and the Catch reports it.
             BM2 = CType(My.Resources.ResourceManager.GetObject(pfade1, My.Resources.Culture), Bitmap)
@@ -393,11 +393,11 @@ Partial Public Class Rahmen
                 ' The pattern image is disposed once the path is filled. The brush only needs it
                 ' during FillPath.
                 RFi = ReadPattern(D3a(IT).Muster, 668!)
-                GR0.FillPath(New TextureBrush(RFi), Rand)
+                br = New TextureBrush(RFi)
+                GR0.FillPath(br, Rand)
+                br.Dispose()
                 RFi.Dispose()
             End If
-
-            BM1 = New Bitmap(DWi, DHi, Imaging.PixelFormat.Format32bppArgb)
 
             ' The hue comes from the control itself, which the Farbton3D handler keeps equal to
             ' D3a(IT).Farbton.
@@ -498,7 +498,6 @@ Partial Public Class Rahmen
     Private Sub ZeigeDemo_SB()
         Try
             'Rahmen SprechBlasen
-            Dim BM1 As Bitmap
             Dim brush As Brush
             Dim p As Integer
             Dim RFpfad As Drawing2D.GraphicsPath
@@ -517,7 +516,6 @@ Partial Public Class Rahmen
             Dim RFL2 As New RectangleF(RFLi, RFGi)
 
             brush = New SolidBrush(Me.BackColor)
-            BM1 = New Bitmap(DWi, DHi, Imaging.PixelFormat.Format32bppArgb)
 
             GR0.FillRectangle(brush, RFL2)
             brush.Dispose()
@@ -542,7 +540,6 @@ Partial Public Class Rahmen
             'Blase aus Voreinstellung
             RF = New Rectangle(CInt(Rfl), CInt(Rft), CInt(H), CInt(B))
             'Pfad für Beschriftung
-            RFpfad = New Drawing2D.GraphicsPath
             RFpfad = BubblesPath(RF)
             If SBa(IT).HFarbe Then
                 hfc = Color.FromArgb(SBa(IT).Transparenz, SBa(IT).Füllfarbe)
@@ -551,14 +548,18 @@ Partial Public Class Rahmen
                 br.Dispose()
             Else
                 RFi = ReadPattern(SBa(IT).Muster, 668!)
-                GR0.FillPath(New TextureBrush(RFi), RFpfad)
+                br = New TextureBrush(RFi)
+                GR0.FillPath(br, RFpfad)
+                br.Dispose()
                 RFi.Dispose()
             End If
             ' Skipping width 0 matters because a GDI+ pen of width 0 still draws a one-pixel line.
             If SBa(IT).Randbreite > 0 Then
                 pen = New Pen(SBa(IT).Randfarbe, Brandt)
                 GR0.DrawPath(pen, RFpfad)
+                pen.Dispose()
             End If
+            RFpfad.Dispose()
             PB.Image = BM0
             EnableButtons(False)
         Catch ex As Exception

@@ -112,7 +112,8 @@ Partial Public Class Rahmen
             Else
                 HRAM = ReadPattern(Haupt.UTa(Haupt.IT).Muster, 668) ' auf Druckergröße normiert
                 ' HRAM is released right after filling. The brush has already taken its pattern.
-                GR0.FillRectangle(New TextureBrush(HRAM), R) : HRAM.Dispose()
+                B = New TextureBrush(HRAM)
+                GR0.FillRectangle(B, R) : B.Dispose() : HRAM.Dispose()
             End If
                 PEN = New Pen(Haupt.UTa(Haupt.IT).Randfarbe) ' Kontur
                 ' The factor 0.02 * 50 is 1, so the pen is as many pixels wide as Randbreite.
@@ -124,6 +125,7 @@ Partial Public Class Rahmen
                 ' lies above the band. With a 4 px pen it is drawn at DHi - 52. Randbreite 0 draws
                 ' no line at all.
                 If Haupt.UTa(Haupt.IT).Randbreite > 0 Then GR0.DrawLine(PEN, 0, Haupt.DHi - w - Breite, Haupt.DWi, Haupt.DHi - w - Breite)
+                PEN.Dispose()
 
             PB.Image = BM0
             EnableButtons(False) ' Alle Buttons vorläufig aussperren

@@ -46,9 +46,9 @@ Public Class TextAusrichtung
         Dim first As Single = -1
 
         'oberstes Pixel mit Sichtbarkeit =255 finden
-        For ypos As Integer = 0 To drawSize.Height - 1
+        For ypos As Integer = 0 To Math.Min(drawSize.Height, Test.Height) - 1
 
-            For xpos As Integer = 0 To drawSize.Width - 1
+            For xpos As Integer = 0 To Math.Min(drawSize.Width, Test.Width) - 1
                 Dim col As Color = Test.GetPixel(xpos, ypos)
                 If col.A = 255 And first < 0 Then
                     ' das erste oberste Pixel gefunden
@@ -58,9 +58,9 @@ Public Class TextAusrichtung
         Next
 
         'unterstes Pixel mit Sichtbarkeit =255 finden
-        For ypos As Integer = drawSize.Height - 1 To 0 Step -1
+        For ypos As Integer = Math.Min(drawSize.Height, Test.Height) - 1 To 0 Step -1
 
-            For xpos As Integer = 0 To drawSize.Width - 1
+            For xpos As Integer = 0 To Math.Min(drawSize.Width, Test.Width) - 1
                 Dim col As Color = Test.GetPixel(xpos, ypos)
                 If col.A = 255 And last < 0 Then
                     ' erste unterste Pixel gefunden
@@ -72,10 +72,12 @@ Public Class TextAusrichtung
         ' Moves the visible midpoint to the box centre: height 40, first 10, last 34 gives dy =
         ' -2.
         dy = 0.5 * (drawSize.Height - last - first)
-        ' Scaled to 1/200 of the height with the sign reversed; dy -2 at height 40 gives 10.
-        Rahmen.DeltaY.Value = CInt(-200 * dy / drawSize.Height)
+        ' Scaled to 1/200 of the height with the sign reversed and kept within DeltaY's range;
+        ' dy -2 at height 40 gives 10.
+        Rahmen.DeltaY.Value = Math.Max(Rahmen.DeltaY.Minimum, Math.Min(Rahmen.DeltaY.Maximum, CInt(-200 * dy / drawSize.Height)))
         yps = 0 + 0.5 * drawSize.Height + Dy
         '
+        b.Dispose()
         b = New SolidBrush(Color.Blue)
         gr.DrawString(TPa(IT).Bildtext, drawFont, b, New PointF(0, yps), fmt)
 
@@ -84,6 +86,7 @@ Public Class TextAusrichtung
 
         Dim p As Pen = New Pen(Color.Red, 1.0F)
         gr.DrawRectangle(p, 0, 0, drawSize.Width, drawSize.Height)
+        p.Dispose() : b.Dispose() : drawFont.Dispose() : fmt.Dispose() : gr.Dispose()
         Bild.Image = Test
         Bild.Invalidate()
 

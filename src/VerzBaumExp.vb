@@ -44,7 +44,7 @@ Public Class VerzBaumExp
     'property für Nodetext
     Public Property SubNodeText() As String
         Set(ByVal value As String)
-            trpath = value
+            sntext = value
         End Set
         Get
             Return sntext
@@ -258,6 +258,7 @@ Public Class VerzBaumExp
                     newNode.Nodes.Add("*")
                     'tag the drive so we can test for NeedsExpand on before expand event
                     newNode.Name = MyDrive  'tag with drive name
+                    newNode.Tag = "N"
                     newNode.ImageIndex = 4
                     newNode.SelectedImageIndex = 4
                     newNode = Nothing
@@ -503,8 +504,6 @@ Public Class VerzBaumExp
             If ebene < parray.Length - 1 Then
                 ebene = ebene + 1
                 FindPos(TV, tvnode, parray, ebene, found)
-            Else
-                found = True
             End If
         Catch
             Pfadfehler()

@@ -92,6 +92,9 @@ Public Class Verzeichnisbaum
         Try
             ok = True
             TV.ImageList = ImageList1          'Zuweisung Imagelist
+            ' Mono selects each following node while it clears a selected tree, and AfterSelect
+            ' would overwrite treepath and treeuser before they are read below.
+            TV.SelectedNode = Nothing
             TV.Nodes.Clear()                   'Löschen Treeview 
             MyPath = MyUserPath()              'Pfad zu dem Verzeichnis EigeneDateien
             LoadUserPathInTreeView()           'Eigene Dateien in Treeview laden
@@ -343,8 +346,6 @@ Public Class Verzeichnisbaum
             If ebene < parray.Length - 1 Then               'Rekursiv bis alle Pfadelemente abgearbeitet sind
                 ebene += 1
                 FindPos(TV, tvnode, parray, ebene, found)
-            Else
-                found = True
             End If
         Catch
             PfadFehler()

@@ -120,7 +120,7 @@ Public Class AusgabeTests
         ' A folder that can be listed but not written.
         Dim gesperrt As String = Path.Combine(Heim, "Gesperrt")
         If Not Directory.Exists(gesperrt) Then Process.Start("ln", "-s /proc/self/fdinfo " & gesperrt).WaitForExit()
-        Dim vervollständigt As String = ""
+        Dim vervollständigt As String = "", anfang As Boolean
         Dim m As List(Of String) = Meldungen(Sub()
                                                   f.Vorschau_B.PerformClick()
                                                   f.Ausgeben_B.PerformClick()
@@ -128,6 +128,9 @@ Public Class AusgabeTests
                                               Sub(d)
                                                   Dim a As BildAusgeben = CType(d, BildAusgeben)
                                                   a.Option1.Checked = True
+                                                  a.VB.treepath = Heim & "\Dialog\Fehlt"
+                                                  a.VB.Splitten()
+                                                  anfang = a.VB.TV.SelectedNode Is a.VB.TV.Nodes(0)
                                                   a.Dateiname.Text = ""
                                                   a.Ok.PerformClick()
                                                   a.Dateiname.Text = "Urlaub.."
@@ -142,6 +145,7 @@ Public Class AusgabeTests
                                                   a.Ok.PerformClick()
                                                   If a.Visible Then a.Abbruch.PerformClick()
                                               End Sub)
+        Assert.True(anfang)
         Assert.Equal("Urlaub.jpg", vervollständigt)
         Assert.Equal(3, m.Count)
         Assert.Equal("Geben Sie den Name der Ausgabedatei ein oder brechen Sie ab!", m(0))
@@ -149,6 +153,19 @@ Public Class AusgabeTests
         Assert.StartsWith("Sie haben kein Schreibrecht für die Ausgabedatei auf " & Heim & "\Gesperrt\", m(2))
         Assert.False(exitok)
         Assert.Empty(Directory.GetFiles(Heim, "Urlaub*", SearchOption.AllDirectories))
+
+        ' A photo at the root of the drive, as the folder tree names it, is saved (Mono cannot write "/\", so the
+        ' correction file is refused there).
+        BP.TreePath_Ein = Path.GetPathRoot(Heim) & "\"
+        Meldungen(Sub() f.Ausgeben_B.PerformClick(), Sub(d)
+                                                         Dim a As BildAusgeben = CType(d, BildAusgeben)
+                                                         a.VB.treepath = Heim & "\Dialog\"
+                                                         a.VB.Splitten()
+                                                         a.Dateiname.Text = "Wurzel.jpg"
+                                                         a.KorrDatWrite.Checked = True
+                                                         a.Ok.PerformClick()
+                                                     End Sub)
+        Assert.True(File.Exists(Path.Combine(Heim, "Dialog", "Wurzel.jpg")))
     End Sub
 
     ' J8

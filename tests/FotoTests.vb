@@ -38,6 +38,14 @@ Public Class FotoTests
         Assert.Equal("hoch.jpg", BP.Name_Ein)
         Assert.Equal("600 x 400 Pixel", f.Auflösung.Text)
         Assert.Equal(10 / 15, f.Bild.Image.Width / f.Bild.Image.Height, 2)
+        ' A folder that is gone (given without the closing backslash) is not found: the tree starts at its first node.
+        w.VB.treepath = Heim & "\WahlExplorer\Fehlt"
+        w.VB.Splitten()
+        Assert.Same(w.VB.TV.Nodes(0), w.VB.TV.SelectedNode)
+        ' A drive that was never opened is taken as the folder (Mono cannot list its root "/\").
+        Dim laufwerk As TreeNode = w.VB.TV.Nodes(1)
+        w.VB.TV.SelectedNode = laufwerk
+        Assert.Equal(laufwerk.Text & "\", w.VB.treepath)
     End Sub
 
     ' J4

@@ -34,6 +34,13 @@ Public Class ZeichnenTests
         ' An empty caption, or an empty first line (Enter at the start), draws nothing for that line.
         Assert.True(Ändert(f.Bild, Sub() f.BildText.Text = ""))
         Assert.True(Ändert(f.Bild, Sub() f.BildText.Text = vbLf & "Zwei"))
+        ' A caption wider and taller than the alignment window is measured within the window.
+        f.BildText.Text = "Eine Beschriftung, die weit über das kleine Fenster hinausreicht"
+        f.Textgröße.Value = 300
+        Using t As New TextAusrichtung()
+            t.Show()
+            Assert.NotNull(t.Bild.Image)
+        End Using
     End Sub
 
     ' J6
