@@ -36,9 +36,8 @@ Partial Public Class Rahmen
                     If bpfad = BP.TreePath_Ein.Trim("\"c) Then
                         Dim s As String = d & "\Start.exe"
                         Dim p As String = d & "\param.txt"
-                        Dim b As String = d & "\pictures"
                         ' All three items must be present before the warning appears.
-                        If File.Exists(s) And File.Exists(p) And Directory.Exists(b) Then
+                        If File.Exists(s) And File.Exists(p) And Directory.Exists(bpfad) Then
                             If deutsch Then
                                 Kom = BP.Name_Ein & " ist ein Bild aus einer DIGISTUDIO-Show. Wenn Sie " & vbNewLine &
                                   "dafür eine Korrekturdatei erzeugen, würde das DIGISTUDIO stören." & vbNewLine & vbNewLine &
@@ -74,7 +73,7 @@ Partial Public Class Rahmen
             BP.SKALD = PixelAnpassung() * (Math.Sqrt((BArr(0).Width ^ 2) + (BArr(0).Height ^ 2)) / DIANORM)
             ' This only sets the resolution stored in the file; the pixel dimensions stay the
             ' same.
-            BOut.SetResolution(Convert.ToSingle(DPI.Value), Convert.ToSingle(DPI.Value))
+            BOut.SetResolution(DPI.Value, DPI.Value)
             SaveCompJPEG(fn, BOut, 95)
 
             If deutsch Then

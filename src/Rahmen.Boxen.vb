@@ -80,8 +80,7 @@ Partial Public Class Rahmen
         End If
 
         ' Button2 is the default, so pressing Enter answers No and leaves the file untouched.
-        Dim answer As DialogResult = MessageBox.Show(Kom, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-        If answer = DialogResult.No Then Exit Sub
+        If MessageBox.Show(Kom, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = DialogResult.No Then Exit Sub
 
         ' The existing user file is backed up first. Overwrite is True, so an older .old backup is
         ' replaced.
@@ -231,7 +230,6 @@ Partial Public Class Rahmen
             BM2 = New Bitmap(DWi, DHi, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
             GR2 = Graphics.FromImage(BM2)
             GR2.PageUnit = GraphicsUnit.Pixel
-            GR2.PageUnit = GraphicsUnit.Pixel
             GR2.InterpolationMode = InterpolationMode.HighQualityBicubic
             GR2.PixelOffsetMode = PixelOffsetMode.HighQuality
             GR2.CompositingQuality = CompositingQuality.HighQuality
@@ -331,7 +329,7 @@ Partial Public Class Rahmen
         Try
             Dim BM1 As Bitmap
             Dim brush As Brush
-            Dim pfade1, pfade2 As String
+            Dim pfade1 As String
             Dim RF As Rectangle
             Dim x, y As Integer
             Dim newColor As Color = Nothing
@@ -342,11 +340,8 @@ Partial Public Class Rahmen
             Dim RFi As Image
             ' Same naming scheme as the 2D frames, for example variant 3 gives "T033".
             pfade1 = "T" & Format(D3a(IT).Variante, "00") & 3
-            pfade2 = "P" & Format(D3a(IT).Muster, "00")
 
-            Dim RFL As New Point(0, 0)
-            Dim RFG As New Size(DWi, DHi)
-            RF = New Rectangle(RFL, RFG)
+            RF = New Rectangle(New Point(0, 0), New Size(DWi, DHi))
 
             brush = New SolidBrush(Me.BackColor)
             GR0.FillRectangle(brush, RF)
@@ -392,7 +387,7 @@ Partial Public Class Rahmen
             Else
                 ' The pattern image is disposed once the path is filled. The brush only needs it
                 ' during FillPath.
-                RFi = ReadPattern(D3a(IT).Muster, 668!)
+                RFi = ReadPattern(D3a(IT).Muster, DWi)
                 br = New TextureBrush(RFi)
                 GR0.FillPath(br, Rand)
                 br.Dispose()
@@ -499,46 +494,40 @@ Partial Public Class Rahmen
         Try
             'Rahmen SprechBlasen
             Dim brush As Brush
-            Dim p As Integer
             Dim RFpfad As Drawing2D.GraphicsPath
             Dim RF As Rectangle
             Dim Rft, Rfl As Single
             Dim Brandt As Single
             Dim RFi As Image
             Dim B, H As Single
-            Dim frb As Single
             Dim pen As Pen
             Dim hfc As Color
             Dim br As Brush
 
-            Dim RFLi As New PointF(0, 0)
-            Dim RFGi As New SizeF(DWi, DHi)
-            Dim RFL2 As New RectangleF(RFLi, RFGi)
+            Dim RFL2 As New RectangleF(New PointF(0, 0), New SizeF(DWi, DHi))
 
             brush = New SolidBrush(Me.BackColor)
 
             GR0.FillRectangle(brush, RFL2)
             brush.Dispose()
-            frb = 0.5F
-            ' Bubble geometry, for example with DWi = 600, DHi = 300 and Randbreite 10: B = 99, H
+            ' Bubble geometry, for example with DWi = 600, DHi = 300 and Randbreite 10: H = 99, B
             ' = 402, Brandt = 0.001 * 402 * 10 = 4.02, Rfl = 0.5 * (600 - 402 - 4.02) = 96.99, Rft
             ' = 0.5 * (300 - 99 - 4.02) = 98.49. The bubble including its border is centred.
-            B = CSng(0.33 * DHi) 'Höhe im Bild proportional zur Höhe
-            H = DWi - 2 * B 'Restliche Breite im Bild
-            p = CInt(0.1 * frb * DWi)
+            H = CSng(0.33 * DHi) 'Höhe im Bild proportional zur Höhe
+            B = DWi - 2 * H 'Restliche Breite im Bild
             'Linienbreite proportional zur Breite der Blase
-            Brandt = CSng((0.001 * H * SBa(IT).Randbreite))
+            Brandt = CSng((0.001 * B * SBa(IT).Randbreite))
             'Left Start
-            Rfl = CSng((0.5 * (DWi - H - Brandt)))
+            Rfl = CSng((0.5 * (DWi - B - Brandt)))
             'Top start auf Blasengröße
-            Rft = CSng((0.5 * (DHi - B - Brandt)))
+            Rft = CSng((0.5 * (DHi - H - Brandt)))
             If Testen Then
                 GR0.DrawLine(Pens.Red, 0, CInt(0.5 * DHi), DWi, CInt(0.5 * DHi))
                 ' Test mode marks the picture's centre lines to check that the bubble is centred.
                 GR0.DrawLine(Pens.Red, CInt(0.5 * DWi), 0, CInt(0.5 * DWi), DHi)
             End If
             'Blase aus Voreinstellung
-            RF = New Rectangle(CInt(Rfl), CInt(Rft), CInt(H), CInt(B))
+            RF = New Rectangle(CInt(Rfl), CInt(Rft), CInt(B), CInt(H))
             'Pfad für Beschriftung
             RFpfad = BubblesPath(RF)
             If SBa(IT).HFarbe Then
@@ -547,7 +536,7 @@ Partial Public Class Rahmen
                 GR0.FillPath(br, RFpfad)
                 br.Dispose()
             Else
-                RFi = ReadPattern(SBa(IT).Muster, 668!)
+                RFi = ReadPattern(SBa(IT).Muster, DWi)
                 br = New TextureBrush(RFi)
                 GR0.FillPath(br, RFpfad)
                 br.Dispose()

@@ -1216,7 +1216,7 @@ Partial Class Rahmen
         Me.Transparenz3D.Maximum = New Decimal(New Integer() {101, 0, 0, 0})
         Me.Transparenz3D.Minimum = New Decimal(New Integer() {1, 0, 0, -2147483648})
         Me.Transparenz3D.Name = "Transparenz3D"
-        Me.Transparenz3D.Size = New System.Drawing.Size(MMAX, 20)
+        Me.Transparenz3D.Size = New System.Drawing.Size(48, 20)
         Me.Transparenz3D.TabIndex = 6
         Me.Transparenz3D.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.Transparenz3D.Value = New Decimal(New Integer() {50, 0, 0, 0})
@@ -1329,7 +1329,7 @@ Partial Class Rahmen
         Me.Muster3D.Location = New System.Drawing.Point(234, 32)
         Me.Muster3D.Maximum = New Decimal(New Integer() {49, 0, 0, 0})
         Me.Muster3D.Name = "Muster3D"
-        Me.Muster3D.Size = New System.Drawing.Size(MMAX, 20)
+        Me.Muster3D.Size = New System.Drawing.Size(48, 20)
         Me.Muster3D.TabIndex = 1
         Me.Muster3D.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1437,7 +1437,7 @@ Partial Class Rahmen
         Me.RandbreiteSB.Maximum = New Decimal(New Integer() {25, 0, 0, 0})
         Me.RandbreiteSB.Minimum = New Decimal(New Integer() {1, 0, 0, -2147483648})
         Me.RandbreiteSB.Name = "RandbreiteSB"
-        Me.RandbreiteSB.Size = New System.Drawing.Size(MMAX, 20)
+        Me.RandbreiteSB.Size = New System.Drawing.Size(48, 20)
         Me.RandbreiteSB.TabIndex = 3
         Me.RandbreiteSB.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1448,7 +1448,7 @@ Partial Class Rahmen
         Me.TransparenzSB.Maximum = New Decimal(New Integer() {101, 0, 0, 0})
         Me.TransparenzSB.Minimum = New Decimal(New Integer() {1, 0, 0, -2147483648})
         Me.TransparenzSB.Name = "TransparenzSB"
-        Me.TransparenzSB.Size = New System.Drawing.Size(MMAX, 20)
+        Me.TransparenzSB.Size = New System.Drawing.Size(48, 20)
         Me.TransparenzSB.TabIndex = 7
         Me.TransparenzSB.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.TransparenzSB.Value = New Decimal(New Integer() {50, 0, 0, 0})
@@ -1528,7 +1528,7 @@ Partial Class Rahmen
         Me.MusterSB.Location = New System.Drawing.Point(234, 32)
         Me.MusterSB.Maximum = New Decimal(New Integer() {49, 0, 0, 0})
         Me.MusterSB.Name = "MusterSB"
-        Me.MusterSB.Size = New System.Drawing.Size(MMAX, 20)
+        Me.MusterSB.Size = New System.Drawing.Size(48, 20)
         Me.MusterSB.TabIndex = 1
         Me.MusterSB.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1537,7 +1537,7 @@ Partial Class Rahmen
         Me.Muster2D.Location = New System.Drawing.Point(234, 32)
         Me.Muster2D.Maximum = New Decimal(New Integer() {49, 0, 0, 0})
         Me.Muster2D.Name = "Muster2D"
-        Me.Muster2D.Size = New System.Drawing.Size(MMAX, 20)
+        Me.Muster2D.Size = New System.Drawing.Size(48, 20)
         Me.Muster2D.TabIndex = 1
         Me.Muster2D.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1618,7 +1618,7 @@ Partial Class Rahmen
         Me.Transparenz2D.Maximum = New Decimal(New Integer() {101, 0, 0, 0})
         Me.Transparenz2D.Minimum = New Decimal(New Integer() {1, 0, 0, -2147483648})
         Me.Transparenz2D.Name = "Transparenz2D"
-        Me.Transparenz2D.Size = New System.Drawing.Size(MMAX, 20)
+        Me.Transparenz2D.Size = New System.Drawing.Size(48, 20)
         Me.Transparenz2D.TabIndex = 6
         Me.Transparenz2D.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.Transparenz2D.Value = New Decimal(New Integer() {50, 0, 0, 0})
@@ -1682,7 +1682,7 @@ Partial Class Rahmen
         Me.Randbreite2D.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.Randbreite2D.Minimum = New Decimal(New Integer() {1, 0, 0, -2147483648})
         Me.Randbreite2D.Name = "Randbreite2D"
-        Me.Randbreite2D.Size = New System.Drawing.Size(MMAX, 20)
+        Me.Randbreite2D.Size = New System.Drawing.Size(48, 20)
         Me.Randbreite2D.TabIndex = 3
         Me.Randbreite2D.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1778,7 +1778,7 @@ Partial Class Rahmen
         Me.RandbreiteUT.Maximum = New Decimal(New Integer() {25, 0, 0, 0})
         Me.RandbreiteUT.Minimum = New Decimal(New Integer() {1, 0, 0, -2147483648})
         Me.RandbreiteUT.Name = "RandbreiteUT"
-        Me.RandbreiteUT.Size = New System.Drawing.Size(MMAX, 20)
+        Me.RandbreiteUT.Size = New System.Drawing.Size(48, 20)
         Me.RandbreiteUT.TabIndex = 3
         Me.RandbreiteUT.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -1789,7 +1789,7 @@ Partial Class Rahmen
         Me.TransparenzUT.Maximum = New Decimal(New Integer() {101, 0, 0, 0})
         Me.TransparenzUT.Minimum = New Decimal(New Integer() {1, 0, 0, -2147483648})
         Me.TransparenzUT.Name = "TransparenzUT"
-        Me.TransparenzUT.Size = New System.Drawing.Size(MMAX, 20)
+        Me.TransparenzUT.Size = New System.Drawing.Size(48, 20)
         Me.TransparenzUT.TabIndex = 6
         Me.TransparenzUT.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.TransparenzUT.Value = New Decimal(New Integer() {50, 0, 0, 0})
@@ -1869,7 +1869,7 @@ Partial Class Rahmen
         Me.MusterUT.Location = New System.Drawing.Point(234, 32)
         Me.MusterUT.Maximum = New Decimal(New Integer() {49, 0, 0, 0})
         Me.MusterUT.Name = "MusterUT"
-        Me.MusterUT.Size = New System.Drawing.Size(MMAX, 20)
+        Me.MusterUT.Size = New System.Drawing.Size(48, 20)
         Me.MusterUT.TabIndex = 1
         Me.MusterUT.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '

@@ -97,7 +97,7 @@ Partial Public Class Rahmen
     Private Sub ZeigeDemo_UT()
         Dim HRAM As System.Drawing.Image
         Dim PEN As Pen
-        Dim Breite, Breite2 As Single
+        Dim Breite As Single
         Try
             Dim B As System.Drawing.Brush = New System.Drawing.SolidBrush(Color.Ivory)
             ' Each preview starts from an ivory background the size of DWi x DHi. The band is the
@@ -110,7 +110,7 @@ Partial Public Class Rahmen
                 Dim B1 As Brush = New System.Drawing.SolidBrush(C)
                 GR0.FillRectangle(B1, R) : B1.Dispose()
             Else
-                HRAM = ReadPattern(Haupt.UTa(Haupt.IT).Muster, 668) ' auf Druckergröße normiert
+                HRAM = ReadPattern(Haupt.UTa(Haupt.IT).Muster, Haupt.DWi) ' auf Druckergröße normiert
                 ' HRAM is released right after filling. The brush has already taken its pattern.
                 B = New TextureBrush(HRAM)
                 GR0.FillRectangle(B, R) : B.Dispose() : HRAM.Dispose()
@@ -120,7 +120,6 @@ Partial Public Class Rahmen
                 ' Randbreite 4 gives a 4 px pen, and the range is 0 to 16 px.
                 PEN.Width = 0.02 * Haupt.UTa(Haupt.IT).Randbreite * w
                 Breite = 0.5 * PEN.Width
-                Breite2 = PEN.Width
                 ' The line sits half a pen width above the band's top edge, so the whole stroke
                 ' lies above the band. With a 4 px pen it is drawn at DHi - 52. Randbreite 0 draws
                 ' no line at all.
@@ -312,7 +311,7 @@ Partial Public Class Rahmen
 
     '***********************************************************
     Private Sub StummeMail() ' Systeminfo und Protokoll rückmelden
-        Dim Antwort As Boolean = True
+        Dim Gesendet As Boolean = True
         If Haupt.deutsch Then
             Haupt.Kom = "Laufprotokoll und Programmoberfläche " + Haupt.PROGNAME + vbCrLf + _
             "werden automatisch an den Autor übermittelt." + vbCrLf + vbCrLf + _
@@ -382,11 +381,11 @@ Partial Public Class Rahmen
             Haupt.WriteProt(ex.Message)
             ' Any failure, whether in the capture, the file, SysInfo or sending, ends up here. It
             ' is logged, and the user is told the transmission can be repeated.
-            Antwort = False
+            Gesendet = False
         End Try
         Me.Cursor = Cursors.Default
 
-        If Antwort Then
+        If Gesendet Then
             If Haupt.deutsch Then
                 Haupt.WriteProt("Die Informationen zur Diagnose wurden automatisch an den Autor übermittelt", 0, "R")
                 Haupt.Kom = "Die Informationen wurden an den Autor übermittelt"
