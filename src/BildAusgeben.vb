@@ -45,7 +45,7 @@ Friend Class BildAusgeben
             SpracheAnpassen()
 
             Tip.Visible = False
-            TB.BorderStyle = 0
+            TB.BorderStyle = BorderStyle.None
             formload = False
             Rahmen.Cursor = Cursors.Default
 
@@ -65,13 +65,11 @@ Friend Class BildAusgeben
         VB.deutsch = deutsch
 
         Dim PicOutWidth, PicOutHeight As Integer
-        Dim ausgabename As String
 
 
         With Rahmen
             PicOutWidth = .PixelAnpassung() * BBBneu.Width
             PicOutHeight = .PixelAnpassung() * BBBneu.Height
-            ausgabename = BP.TreePath_Aus & BP.Name_Aus
 
             If deutsch Then
                 Me.Text = "Bild ausgeben"
@@ -161,18 +159,17 @@ Friend Class BildAusgeben
     End Sub
 
     Private Sub AusgabeVariante()
-        ' This local vbpfad hides the field of the same name, and the field is not changed here.
-        Dim vbpfad, vname, vextension As String
+        Dim vdatei, vname, vextension As String
 
         vextension = Path.GetExtension(BP.Name_Ein)                 'Bildextension
         vname = Path.GetFileNameWithoutExtension(BP.Name_Ein)           'Dateiname ohne  Extension
         ' For example, Foto.jpg becomes Foto_B.jpg.
-        vbpfad = vname & "_B" & vextension
+        vdatei = vname & "_B" & vextension
 
         ' Option1 only re-enables the tree. treepath stays wherever the tree currently points.
         If Option1.Checked = True Then                                  'Option auswerten
             VB.TV.Enabled = True
-            Dateiname.Text = vbpfad
+            Dateiname.Text = vdatei
             Dateiname.ReadOnly = False
             Dateiname.BackColor = SystemColors.Window
             KorrDatWrite.Enabled = True
@@ -180,7 +177,7 @@ Friend Class BildAusgeben
         End If
         If Option2.Checked = True Then
             VB.TV.Enabled = False
-            Dateiname.Text = vbpfad
+            Dateiname.Text = vdatei
             Dateiname.ReadOnly = False
             Dateiname.BackColor = SystemColors.Window
             KorrDatWrite.Enabled = True
@@ -236,26 +233,24 @@ Friend Class BildAusgeben
         End If
 
 
-        Dim string1 As String
-        string1 = Dateiname.Text
+        Dim eingabe As String
+        eingabe = Dateiname.Text
 
         ' A name without an extension is completed and the dialog stays open, so the user sees the
         ' new name and must press Ok again. GetExtension also returns an empty string for a
         ' trailing dot, so "Urlaub.." becomes "Urlaub.jpg".
-        If Path.GetExtension(string1) = "" Then
+        If Path.GetExtension(eingabe) = "" Then
 
 
-            Do While string1.EndsWith(".")
-                string1 = string1.Substring(0, Len(string1) - 1)
+            Do While eingabe.EndsWith(".")
+                eingabe = eingabe.Substring(0, Len(eingabe) - 1)
             Loop
-            Dateiname.Text = string1 & ".jpg"
+            Dateiname.Text = eingabe & ".jpg"
             Exit Sub
         End If
 
-        Dim extension As String
-        extension = Path.GetExtension(Dateiname.Text)
         ' The comparison ignores case, so ".jpg", ".JPG" and ".Jpg" pass. ".jpeg" is rejected.
-        If extension.ToUpper <> ".JPG" Then
+        If Path.GetExtension(Dateiname.Text).ToUpper <> ".JPG" Then
             If deutsch Then
                 Kom = "Es ist nur der Dateityp '.jpg' erlaubt!"
             Else
@@ -300,7 +295,7 @@ Friend Class BildAusgeben
     ''' Both handlers are attached to the same KeyDown event, so F1 calls Hilfe.Show twice.
     ''' KeyPreview lets F1 work while a child control has focus.
     ''' </summary>
-    Private Sub ShowNew_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub BildAusgeben_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F1 Then
             Hilfe.Show()
         End If

@@ -2,7 +2,6 @@ Public Class MailText
 
     Private Sub Me_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'wird beim Laden der Form ausgeführt
-        Dim tab As Integer = 30
         If deutsch = True Then
             Label1.Text = "Die automatische Erzeugung der Mail ist fehlgeschlagen!" & vbNewLine & _
                 "Senden Sie bitte folgenden Mailtext extern an autor@beispiel.example"

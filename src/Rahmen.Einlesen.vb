@@ -6,8 +6,6 @@ Imports System.Drawing.Text
 Partial Public Class Rahmen
     Inherits System.Windows.Forms.Form
 
-    'Fields
-
 #Region "Einlesen, Foto, Menüs"
 
     Private Sub FOBEinlesen() 'liest einen frühreren Bearbeitungsstand
@@ -50,7 +48,7 @@ Partial Public Class Rahmen
                 If VName = "BP.DX1" Then BP.DX1 = CType(PValue, Single)
                 If VName = "BP.DX2" Then BP.DX2 = CType(PValue, Single)
                 If VName = "BP.DY1" Then BP.PixelNeu = CType(PValue, Integer)
-                If VName = "BP.DY2" Then BP.Skald = CType(PValue, Integer)
+                If VName = "BP.DY2" Then BP.SKALD = CType(PValue, Integer)
 
                 ' Each "Nr" line selects the entry that all following TP, D2, D3, SB and UT lines
                 ' write to, so it must come before them. The entry starts from the defaults, as a
@@ -325,7 +323,7 @@ Partial Public Class Rahmen
         Close()                 'Verlasse das Programm
     End Sub
 
-    Private Sub m_MeineFonts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_SchriftartenVerwalten.Click 'Schriftarten verwalten
+    Private Sub m_SchriftartenVerwalten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_SchriftartenVerwalten.Click 'Schriftarten verwalten
 
         Schriftarten.ShowDialog()                                       'aufrufen, verweilen
         ' ShowDialog blocks until the fonts dialog is closed, so the list is refilled only
@@ -354,9 +352,6 @@ Partial Public Class Rahmen
 
     End Sub
 
-#End Region
-
-#Region "Designer"
 #End Region
 
 End Class

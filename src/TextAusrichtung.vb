@@ -26,11 +26,10 @@ Public Class TextAusrichtung
         ' 100 becomes 20 px.
         Dim size As Single = scale * System.Convert.ToInt32(Rahmen.Textgröße.Value)
         Dim fst As FontStyle = CInt(IIf(Rahmen.Fontstil.Checked, FontStyle.Bold, FontStyle.Regular))
-        Dim grpu As GraphicsUnit = GraphicsUnit.Pixel
-        Dim drawFont As New System.Drawing.Font(TPa(IT).Fontname, size, fst, grpu)
+        Dim drawFont As New System.Drawing.Font(TPa(IT).Fontname, size, fst, GraphicsUnit.Pixel)
         ' MeasureString includes space around the glyphs, so the visible rows are found by
         ' scanning.
-        Dim drawSize As System.Drawing.SizeF = New System.Drawing.SizeF(gr.MeasureString(TPa(IT).Bildtext, drawFont))
+        Dim drawSize As System.Drawing.SizeF = gr.MeasureString(TPa(IT).Bildtext, drawFont)
         Dim yps As Single = 0
         Dim dy As Single = 0
 
@@ -75,14 +74,14 @@ Public Class TextAusrichtung
         ' Scaled to 1/200 of the height with the sign reversed and kept within DeltaY's range;
         ' dy -2 at height 40 gives 10.
         Rahmen.DeltaY.Value = Math.Max(Rahmen.DeltaY.Minimum, Math.Min(Rahmen.DeltaY.Maximum, CInt(-200 * dy / drawSize.Height)))
-        yps = 0 + 0.5 * drawSize.Height + Dy
+        yps = 0.5 * drawSize.Height + dy
         '
         b.Dispose()
         b = New SolidBrush(Color.Blue)
         gr.DrawString(TPa(IT).Bildtext, drawFont, b, New PointF(0, yps), fmt)
 
         WriteProt("yps=" & yps, 0, "B")
-        WriteProt("dd / first / last / max=" & Dy & " / " & first & " / " & last & " / " & drawSize.Height, 0, "")
+        WriteProt("dd / first / last / max=" & dy & " / " & first & " / " & last & " / " & drawSize.Height, 0, "")
 
         Dim p As Pen = New Pen(Color.Red, 1.0F)
         gr.DrawRectangle(p, 0, 0, drawSize.Width, drawSize.Height)
