@@ -164,16 +164,16 @@ Public Class Dateiliste
     Private Sub AddChildNodes(ByVal dirNode As TreeNode)
         Dim dirInfo As DirectoryInfo = New DirectoryInfo(dirNode.FullPath)
         Try
-            Dim access As Boolean
+            Dim noAccess As Boolean
             For Each subDir As DirectoryInfo In dirInfo.GetDirectories
                 Try
-                    access = False
+                    noAccess = False
                     ' Folders whose file listing throws are left out of the tree.
                     subDir.GetFiles("*.*")
                 Catch
-                    access = True
+                    noAccess = True
                 End Try
-                If access = False Then
+                If noAccess = False Then
                     Dim chnode As New TreeNode(subDir.Name)
                     chnode.ImageIndex = 0
                     chnode.SelectedImageIndex = 1
@@ -204,24 +204,24 @@ Public Class Dateiliste
     Private Sub TV_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TV.AfterSelect
         '#############################################################
         Dim start As String
-        Dim cCC As String
-        cCC = Me.BSlash(e.Node.FullPath)
+        Dim nodepath As String
+        nodepath = Me.BSlash(e.Node.FullPath)
         Dim ind As Integer
-        ind = InStr(cCC, "\\")
-        start = cCC.Substring(0, ind)
-        truser = IIf(start = MyPath Or cCC = MyPath, True, False)
+        ind = InStr(nodepath, "\\")
+        start = nodepath.Substring(0, ind)
+        truser = IIf(start = MyPath Or nodepath = MyPath, True, False)
         '#############################################################
         Try
             Me.Dateien.Items.Clear()
             ' Mono raises no SelectedIndexChanged when the list is cleared: the file picked in the
             ' folder left goes all the same.
             Dateien_SelectedIndexChanged()
-            Dim dirinfo As New DirectoryInfo(cCC)
+            Dim dirinfo As New DirectoryInfo(nodepath)
             For Each fi As FileInfo In dirinfo.GetFiles(musteri)
                 Me.Dateien.Items.Add(fi.Name)
             Next
             ' Stored with single backslashes so that Splitten can cut and split it.
-            trpath = cCC.Replace("\\", "\")
+            trpath = nodepath.Replace("\\", "\")
             RaiseEvent TVAfterSel()
         Catch ex As Exception
         End Try
@@ -241,7 +241,7 @@ Public Class Dateiliste
             found = False
             If ebene = 0 Then
                 For Each node In TV.Nodes
-                    If node.Text.ToLower = parray(ebene).ToString.ToLower Then
+                    If node.Text.ToLower = parray(ebene).ToLower Then
                         ' Expanding fills the children through TV_BeforeExpand, so the next level
                         ' has nodes to search.
                         node.Expand()
@@ -252,7 +252,7 @@ Public Class Dateiliste
                 Next
             Else
                 For Each node In tvnode.Nodes
-                    If node.Text.ToLower = parray(ebene).ToString.ToLower Then
+                    If node.Text.ToLower = parray(ebene).ToLower Then
                         node.Expand()
                         tvnode = node
                         found = True
@@ -291,7 +291,7 @@ Public Class Dateiliste
         End If
         RaiseEvent DateienSelIndChanged()
     End Sub
-    Private Sub Dateien_Cli(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dateien.Click
+    Private Sub Dateien_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dateien.Click
         If Dateien.SelectedItems.Count > 0 Then
             fname = Dateien.SelectedItem.ToString
         Else

@@ -391,7 +391,7 @@ Partial Public Module Haupt
     ''' </summary>
     Friend Sub ZeichneElement(ByVal g As Graphics, ByVal W As Integer, ByVal H As Integer, ByVal demo As Boolean)
         Dim tp As TextParameter = TPa(IT)
-        Dim s As Single = CSng(Math.Sqrt(CDbl(W) ^ 2 + CDbl(H) ^ 2) / DIANORM)
+        Dim s As Single = CSng(Math.Sqrt(W ^ 2 + H ^ 2) / DIANORM)
         Dim gr As Single = tp.Textgröße * s
         Dim e As Single = 0.2F * tp.Effektbreite * s
         Dim ff As New FontFamily(tp.Fontname)

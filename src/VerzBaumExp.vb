@@ -125,7 +125,7 @@ Public Class VerzBaumExp
         End Get
     End Property
 
-    Private Sub Verzeichnisbaum_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub VerzBaumExp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BackColor = Color.FromArgb(0, 224, 224, 224)
     End Sub
 
@@ -221,14 +221,13 @@ Public Class VerzBaumExp
 
     Private Sub LoadUserPathInTreeView()
 
-        Dim MyUserPath = MyPath
         'create new node for this drive and add it to the treeview
-        Dim newMyUserPath As TreeNode = TV.Nodes.Add(MyUserPath)
+        Dim newMyUserPath As TreeNode = TV.Nodes.Add(MyPath)
         'first add a place holder dummy node so the user
         'can click the plus sign
         newMyUserPath.Nodes.Add("*")
         'tag the drive so we can test for NeedsExpand on before expand event
-        newMyUserPath.Name = MyUserPath  'tag with drive name
+        newMyUserPath.Name = MyPath  'tag with drive name
         ' Image index 5 is the profile icon, 4 the drive icon, 0/1 a closed/open folder and 6/7 a
         ' photo block.
         newMyUserPath.ImageIndex = 5
@@ -277,7 +276,6 @@ Public Class VerzBaumExp
         'get then directory info object
         Dim dirInfo As New DirectoryInfo(dirNode.FullPath)
         Dim SubDirs() As DirectoryInfo
-        Dim allFiles() As FileInfo
         Dim SubDir As DirectoryInfo
         Dim tstBool As Boolean
         Dim tstNode As TreeNode
@@ -295,7 +293,7 @@ Public Class VerzBaumExp
                     tstBool = False
                     ' The file list only serves as a read test: a folder whose files cannot be
                     ' listed is left out of the tree.
-                    allFiles = SubDir.GetFiles("*.*")
+                    SubDir.GetFiles("*.*")
                 Catch
                     'user has no rights so skip this one
                     tstBool = True
@@ -324,13 +322,13 @@ Public Class VerzBaumExp
     Private Sub AddBlockNodes(ByVal dirNode As TreeNode)
         'get then directory info object
         Dim dirInfo As New DirectoryInfo(dirNode.FullPath)
-        Dim BdirInfo As System.IO.FileInfo()
+        Dim jpgFiles As System.IO.FileInfo()
         Dim actAnz, InS, InB, InBlock As Integer
         Dim tstNode As TreeNode
 
         Try
-            BdirInfo = dirInfo.GetFiles("*.jpg")            'alle jpg-Dateien
-            actAnz = BdirInfo.Length                        'gesamte Anzahl
+            jpgFiles = dirInfo.GetFiles("*.jpg")            'alle jpg-Dateien
+            actAnz = jpgFiles.Length                        'gesamte Anzahl
 
             If actAnz > snsize Then                         'Anzahl grösser blocksize
 
@@ -480,7 +478,7 @@ Public Class VerzBaumExp
             Dim Node As TreeNode
             If ebene = 0 Then
                 For Each Node In TV.Nodes
-                    If Node.Text.ToLower = parray(ebene).ToString.ToLower Then
+                    If Node.Text.ToLower = parray(ebene).ToLower Then
                         ' Expand fills the children through BeforeExpand, so the next level has
                         ' nodes to search.
                         Node.Expand()
@@ -492,7 +490,7 @@ Public Class VerzBaumExp
             Else
                 'parray(1)
                 For Each Node In tvnode.Nodes
-                    If Node.Text.ToLower = parray(ebene).ToString.ToLower Then
+                    If Node.Text.ToLower = parray(ebene).ToLower Then
                         Node.Expand()
                         tvnode = Node
                         found = True

@@ -86,8 +86,6 @@ Public Class Verzeichnisbaum
     Public Sub Splitten()                      'Aufruf von Aussen, Aufbau Treeview
         Dim Node1 As TreeNode
         Dim ebene As Integer = 0
-        Dim e As String
-        Dim [cChar]() As Char
 
         Try
             ok = True
@@ -103,8 +101,7 @@ Public Class Verzeichnisbaum
             If truser Then
                 'Der Startordner kann kein Unterordner von "eigene Dateien" sein,
                 'denn als Start wird immer die Wurzel von "Eigene Dateien" gewählt
-                e = trpath.Substring(MyPath.Length - 1)     'Pfad nach "Eigene Dateien"
-                parray = e.Split(New Char() {"\"c})         'Array Startpfad
+                parray = trpath.Substring(MyPath.Length - 1).Split(New Char() {"\"c})     'Array Startpfad nach "Eigene Dateien"
                 parray(0) = MyPath
                 Node1 = TV.Nodes(parray(0))    'Start = Wurzel "Eigene Dateien"
             Else
@@ -209,11 +206,11 @@ Public Class Verzeichnisbaum
 
     'Aufbau Treeview aus Ordner-Unterstruktur
     Private Sub AddChildNodes(ByVal dirNode As TreeNode)
-        Dim subDir As DirectoryInfo = New DirectoryInfo(dirNode.FullPath)
+        Dim dirInfo As DirectoryInfo = New DirectoryInfo(dirNode.FullPath)
         Dim error0 As Boolean
         Try
             Dim subDirInfo As DirectoryInfo
-            For Each subDirInfo In subDir.GetDirectories()      'Für jedes Unter-Directory
+            For Each subDirInfo In dirInfo.GetDirectories()      'Für jedes Unter-Directory
 
                 Try
                     error0 = False
@@ -303,12 +300,10 @@ Public Class Verzeichnisbaum
 
     'Backslash ergänzen, falls nicht vorhanden (aus: FileTransfer)
     Private Function BSlash(ByVal name As String) As String
-        Dim kname As String
         If Not name.EndsWith("\") Then
             name += "\"
         End If
-        kname = name
-        Return kname
+        Return name
     End Function
 
     'Suche den Pfad in der Pfadstruktur durch rekursives Aufrufen der Funktion
@@ -322,7 +317,7 @@ Public Class Verzeichnisbaum
             If ebene = 0 Then                  'Bei der ersten Iteration die treeview-Nodes durchsuchen
                 For Each Node1 As TreeNode In TV.Nodes        'In den Knoten der Treeview suchen
                     ' Case-insensitive, so "c:\" matches the node "C:\".
-                    If Node1.Text.ToLower = parray(ebene).ToString.ToLower Then   'Getestetes ohne ToLower
+                    If Node1.Text.ToLower = parray(ebene).ToLower Then   'Getestetes ohne ToLower
                         ' Expanding raises BeforeExpand, which replaces the "*" placeholder with
                         ' the real subfolders; without it the next level would only find "*".
                         Node1.Expand()
@@ -333,7 +328,7 @@ Public Class Verzeichnisbaum
                 Next
             Else
                 For Each Node2 As TreeNode In tvnode.Nodes        'In den sub Knoten der Treeview suchen
-                    If Node2.Text.ToLower = parray(ebene).ToString.ToLower Then
+                    If Node2.Text.ToLower = parray(ebene).ToLower Then
                         Node2.Expand()
                         tvnode = Node2
                         found = True
